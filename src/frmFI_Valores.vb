@@ -1,0 +1,164 @@
+Imports System.Data.SqlServerCe
+
+''' <summary>
+''' Steps through one sheet's items, saving value and status per item.
+''' </summary>
+Public Class frmFI_Valores
+    Dim daFI As SqlCeDataAdapter
+    Dim dsFI As New DataSet()
+    Dim drFI As DataRow
+    Dim nRow As Integer
+    Dim bOK As Boolean
+    Dim frmProv As New frmFI_Providencias
+    Public CurrentRow As Integer = 0
+
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+
+    Private Sub frmFI_Valores_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        nRow = CurrentRow
+        Carrega_Dados()
+    End Sub
+
+    Private Sub Carrega_Dados()
+        Dim dsAux1 As New DataSet
+        Dim dsData As New DataSet
+        Dim drAux1 As DataRow
+        Dim S As String
+
+        S = "SELECT RI.ID,RI.LOC_CODIGO,VI.VI_CODIGO,VI.VI_TITULO,MI.MI_TITULO,RI.VI_VALOR,RI.VI_MEDIDA,RI.VI_SITUAC "
+        S = S & "FROM SMIRI1P RI "
+        S = S & "INNER JOIN SMIVI VI ON VI.VI_CODIGO=RI.VI_CODIGO "
+        S = S & "INNER JOIN SMIMI MI ON MI.MI_CODIGO=RI.MI_CODIGO "
+        S = S & "WHERE RI.FI_CODIGO=@FI_CODIGO "
+
+        cls.vCmd.CommandText = S
+        cls.vCmd.Parameters.Clear()
+        cls.vCmd.Parameters.Add(New SqlCeParameter("@FI_CODIGO", FI_CODIGO & ""))
+
+        daFI = New SqlCeDataAdapter(cls.vCmd)
+
+        ' Clearing first makes each reload replace the rows instead of adding a second copy.
+        dsFI.Clear()
+        daFI.Fill(dsFI)
+        cls.vCmd.Parameters.Clear()
+
+        Dim myTable1 As DataTable
+        myTable1 = New DataTable
+
+        myTable1.Columns.Add("display")
+        myTable1.Columns.Add("value")
+
+        drAux1 = myTable1.NewRow
+        drAux1.Item("display") = "N - Normal"
+        drAux1.Item("value") = "N"
+        myTable1.Rows.Add(drAux1)
+
+        drAux1 = myTable1.NewRow
+        drAux1.Item("display") = "A - Atenção"
+        drAux1.Item("value") = "A"
+        myTable1.Rows.Add(drAux1)
+
+        drAux1 = myTable1.NewRow
+        drAux1.Item("display") = "C - Crítico"
+        drAux1.Item("value") = "C"
+        myTable1.Rows.Add(drAux1)
+
+        vVI_SITUAC.ValueMember = "value"
+
+        vVI_SITUAC.DisplayMember = "display"
+        vVI_SITUAC.DataSource = (myTable1)
+
+        CurrentRow = nRow
+        Monta_Form()
+    End Sub
+
+    Sub Monta_Form()
+        ' nRow must index an existing row; a sheet with no items throws here.
+        drFI = dsFI.Tables(0).Rows(nRow)
+
+        ID = CStr(drFI("ID"))
+
+        vFI_CODIGO.Text = cls.mascara_FI(FI_CODIGO)
+        vLOC_CODIGO.Text = cls.f_decod("LOC_CODIGO", CStr(drFI("LOC_CODIGO")), "SMICL_COMPLETO", "LOC_TITULO")
+        VI_CODIGO = CStr(drFI("VI_CODIGO"))
+        vVI_CODIGO.Text = CStr(drFI("VI_TITULO"))
+        vMI_CODIGO.Text = CStr(drFI("MI_TITULO"))
+        ' ToString, not CStr, because VI_VALOR is NULL for items saved blank; DBNull gives "".
+        vVI_VALOR.Text = drFI("VI_VALOR").ToString()
+
+        vVI_SITUAC.SelectedValue = drFI("VI_SITUAC")
+
+        ' Disabling the buttons at either end keeps nRow inside the row range.
+        btnAnterior.Enabled = nRow > 0
+        btnProximo.Enabled = nRow < dsFI.Tables(0).Rows.Count - 1
+
+        InputPanel1.Enabled = True
+        vVI_SITUAC.Focus()
+
+    End Sub
+
+    Private Sub btnCancelar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancelar.Click
+        InputPanel1.Enabled = False
+        Me.Close()
+
+    End Sub
+
+    Private Sub btnAnterior_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAnterior.Click
+        nRow = nRow - 1
+        Monta_Form()
+    End Sub
+
+    Private Sub btnProximo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnProximo.Click
+        nRow = nRow + 1
+        Monta_Form()
+    End Sub
+
+    Private Sub btnOK_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
+
+        Dim S As String
+
+        cls.vCmd.Parameters.Clear()
+        ' A blank value stores NULL, and @VI_VALOR is then added only when the placeholder is in
+        ' the text, so the two stay matched.
+        S = "UPDATE SMIRI1P SET VI_VALOR=" & IIf(Trim(vVI_VALOR.Text) <> "", "@VI_VALOR", "NULL") & ",VI_SITUAC=@VI_SITUAC "
+        S = S & "WHERE ID=" & ID
+        cls.vCmd.CommandText = S
+        ' Val reads only "." as a decimal point and stops at the first other character, so "12,5"
+        ' would save 12; after the swap it saves 12.5.
+        If Trim(vVI_VALOR.Text) <> "" Then cls.vCmd.Parameters.Add(New SqlCeParameter("@VI_VALOR", Val(Replace(vVI_VALOR.Text, ",", "."))))
+        cls.vCmd.Parameters.Add(New SqlCeParameter("@VI_SITUAC", vVI_SITUAC.SelectedValue & ""))
+        Try
+            cls.vCmd.ExecuteNonQuery()
+
+        Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "Erro")
+        End Try
+        cls.vCmd.Parameters.Clear()
+
+        MsgBox("Inspeção informada com sucesso", MsgBoxStyle.Information, "Concluído")
+
+        If nRow < dsFI.Tables(0).Rows.Count - 1 Then
+            nRow = nRow + 1
+        Else
+            InputPanel1.Enabled = False
+            Me.Close()
+        End If
+
+        InputPanel1.Enabled = False
+
+        ' Only A or C opens the corrective-action form; N and no selection skip it.
+        If vVI_SITUAC.SelectedValue <> "N" And vVI_SITUAC.SelectedValue <> "" Then
+            MsgBox("Informe uma providencia se for o caso", MsgBoxStyle.Information, "Inspeção não Normal")
+            cls.loadForm(frmProv, Me)
+
+        End If
+
+        ' Reloads so the saved values appear and the advanced row is shown.
+        Carrega_Dados()
+
+    End Sub
+
+
+End Class

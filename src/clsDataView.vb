@@ -65,6 +65,7 @@ Public Class clsDataView
                 cln.HeaderText = dtView.Columns(i).Caption
                 tbl.GridColumnStyles.Add(cln)
             Next
+            dgTable.TableStyles.Clear()
             dgTable.TableStyles.Add(tbl)
             dgTable.DataSource = dtView
         Catch err As Exception

@@ -769,7 +769,7 @@ Public Class clsSOLLAVIK
                 sTexto = sTexto & "'" & Reader("VI_CODIGO").ToString.Replace("'", "''") & "',"
                 sTexto = sTexto & "'" & Reader("MI_CODIGO").ToString.Replace("'", "''") & "',"
                 sTexto = sTexto & "'" & Reader("MD_REFER").ToString.Replace("'", "''") & "',"
-                sTexto = sTexto & Reader("MD_VALOR").ToString.Replace(",", ".") & ","
+                sTexto = sTexto & IIf(Reader("MD_VALOR").ToString = "", "NULL", Reader("MD_VALOR").ToString.Replace(",", ".")) & ","
                 sTexto = sTexto & "'" & Reader("MD_STATUS").ToString.Replace("'", "''") & "',"
                 sTexto = sTexto & "'" & Reader("MD_PROVIDENCIA").ToString.Replace("'", "''") & "')"
                 Arquivo.WriteLine(sTexto)
@@ -867,7 +867,7 @@ Public Class clsSOLLAVIK
             While Reader.Read
                 sTexto = ""
                 sTexto += "INSERT INTO SOLLAVIK_MOB_RI1P (FI_CODIGO,LOC_CODIGO,VI_CODIGO,VI_SITUAC,VI_VALOR,MI_CODIGO,VI_MEDIDA,TS_CODIGO,SS_SEM_P,CI_CODIGO,EF_CODIGO,SS_CONFIAB,PROV_REAL) "
-                sTexto = sTexto & "VALUES ('" & Reader("FI_CODIGO").ToString & "','" & Reader("LOC_CODIGO").ToString & "','" & Reader("VI_CODIGO").ToString & "','" & Reader("VI_SITUAC").ToString & "'," & Reader("VI_VALOR").ToString.Replace(",", ".") & ",'" & Reader("MI_CODIGO").ToString & "','" & _
+                sTexto = sTexto & "VALUES ('" & Reader("FI_CODIGO").ToString & "','" & Reader("LOC_CODIGO").ToString & "','" & Reader("VI_CODIGO").ToString & "','" & Reader("VI_SITUAC").ToString & "'," & IIf(Reader("VI_VALOR").ToString = "", "NULL", Reader("VI_VALOR").ToString.Replace(",", ".")) & ",'" & Reader("MI_CODIGO").ToString & "','" & _
                     Reader("VI_MEDIDA").ToString & "','" & Reader("TS_CODIGO").ToString & "','" & Reader("SS_SEM_P").ToString & "','" & Reader("CI_CODIGO").ToString & "','" & Reader("EF_CODIGO").ToString & "','" & Reader("SS_CONFIAB").ToString & "','" & Reader("PROV_REAL").ToString & "')"
                 Arquivo.WriteLine(sTexto)
                 contador = contador + 1
@@ -1101,9 +1101,9 @@ Public Class clsSOLLAVIK
         par(6) = New SqlCeParameter("@USUARIO", ReUSUARIO)
         par(7) = New SqlCeParameter("@OS_CODIGO", vOS_CODIGO)
         Executa_SQL(par)
+        par = New SqlCeParameter(99) {}
+        par(1) = New SqlCeParameter("@OS_CODIGO", vOS_CODIGO)
         If vOS_COPIA Then
-            par = New SqlCeParameter(99) {}
-            par(1) = New SqlCeParameter("@OS_CODIGO", vOS_CODIGO)
             sSql = "UPDATE SMIOS2 SET OS_MT_Q_R=OS_MT_Q_P "
             sSql += "WHERE OS_CODIGO=@OS_CODIGO "
             sSql += "AND OS_MT_Q_R=0"
@@ -1116,18 +1116,18 @@ Public Class clsSOLLAVIK
             sSql += "OS_MO_HR_R=OS_MO_HR_P "
             sSql += "WHERE OS_CODIGO=@OS_CODIGO"
             Executa_SQL(par)
-
-            sSql = "INSERT INTO SMIOSP (OS_CODIGO,OS_STATUS,TS_CODIGO,CI_CODIGO,EF_CODIGO,CT_NOME_R,OS_OBS,MN_CODIGO,MODI_OPER,MODI_DATA,OS_COPIA) "
-            sSql += "VALUES (@OS_CODIGO,'5',@TS_CODIGO,@CI_CODIGO,@EF_CODIGO,@CT_NOME_R,@OS_OBS,NULL,@USUARIO,GETDATE(),@OS_COPIA)"
-            par(2) = New SqlCeParameter("@TS_CODIGO", vTS_CODIGO)
-            par(3) = New SqlCeParameter("@CI_CODIGO", vCI_CODIGO)
-            par(4) = New SqlCeParameter("@EF_CODIGO", vEF_CODIGO)
-            par(5) = New SqlCeParameter("@CT_NOME_R", vCT_NOME_R)
-            par(6) = New SqlCeParameter("@OS_OBS", vOS_OBS)
-            par(7) = New SqlCeParameter("@USUARIO", ReUSUARIO)
-            par(8) = New SqlCeParameter("@OS_COPIA", IIf(vOS_COPIA, "S", "N"))
-            Executa_SQL(par)
         End If
+
+        sSql = "INSERT INTO SMIOSP (OS_CODIGO,OS_STATUS,TS_CODIGO,CI_CODIGO,EF_CODIGO,CT_NOME_R,OS_OBS,MN_CODIGO,MODI_OPER,MODI_DATA,OS_COPIA) "
+        sSql += "VALUES (@OS_CODIGO,'5',@TS_CODIGO,@CI_CODIGO,@EF_CODIGO,@CT_NOME_R,@OS_OBS,NULL,@USUARIO,GETDATE(),@OS_COPIA)"
+        par(2) = New SqlCeParameter("@TS_CODIGO", vTS_CODIGO)
+        par(3) = New SqlCeParameter("@CI_CODIGO", vCI_CODIGO)
+        par(4) = New SqlCeParameter("@EF_CODIGO", vEF_CODIGO)
+        par(5) = New SqlCeParameter("@CT_NOME_R", vCT_NOME_R)
+        par(6) = New SqlCeParameter("@OS_OBS", vOS_OBS)
+        par(7) = New SqlCeParameter("@USUARIO", ReUSUARIO)
+        par(8) = New SqlCeParameter("@OS_COPIA", IIf(vOS_COPIA, "S", "N"))
+        Executa_SQL(par)
         Return True
     End Function
 
@@ -1311,7 +1311,7 @@ Public Class clsSOLLAVIK
 
     Public Function AppPath() As String
         Dim sAppPath As String = System.IO.Path.GetDirectoryName( _
-        System.Reflection.Assembly.GetExecutingAssembly().GetName().CodeBase)
+        System.Reflection.Assembly.GetExecutingAssembly().Location)
 
         Return sAppPath
     End Function

@@ -101,6 +101,7 @@ Partial Public Class frmFI_Dados
 
             tsADD.GridColumnStyles.Add(tcsNIVEL)
 
+            dgAdicionais.TableStyles.Clear()
             dgAdicionais.TableStyles.Add(tsADD)
             dgAdicionais.DataSource = tblADD
             dgAdicionais.RowHeadersVisible = False

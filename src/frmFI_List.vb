@@ -126,6 +126,7 @@ Public Class frmFI_List
         Loop
         RdR.Close()
         cCmd.Dispose()
+        dgLista_FI.TableStyles.Clear()
         dgLista_FI.TableStyles.Add(ts)
         dgLista_FI.DataSource = dt
         dgLista_FI.Refresh()

@@ -19,7 +19,7 @@ Public Class frmFI_PI
 
     End Sub
 
-    Private Sub dgPontos_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles dgPontos.DoubleClick
+    Private Sub dgPontos_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles dgPontos.DoubleClick, btnPopValores.Click
         Atualiza_Variaveis()
         Dim x As New frmFI_Valores
         x.CurrentRow = nRow
@@ -28,6 +28,12 @@ Public Class frmFI_PI
         Me.nRow = x.CurrentRow
         monta_grid()
 
+    End Sub
+
+    Private Sub btnPopProvidencias_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnPopProvidencias.Click
+        Atualiza_Variaveis()
+        cls.loadForm(New frmFI_Providencias, Me)
+        monta_grid()
     End Sub
 
     ''' <summary>

@@ -22,6 +22,7 @@ Partial Class frmOS_List
     Me.btn_ACAO = New System.Windows.Forms.MenuItem
     Me.btn_MEDICOES = New System.Windows.Forms.MenuItem
     Me.btn_APROPRIACAO = New System.Windows.Forms.MenuItem
+    Me.btn_MATERIAIS = New System.Windows.Forms.MenuItem
     Me.btn_PESQUISAR = New System.Windows.Forms.MenuItem
     Me.btn_SAIR = New System.Windows.Forms.MenuItem
     Me.dgLista_OS = New System.Windows.Forms.DataGrid
@@ -44,6 +45,7 @@ Partial Class frmOS_List
     '
     Me.btn_ACAO.MenuItems.Add(Me.btn_MEDICOES)
     Me.btn_ACAO.MenuItems.Add(Me.btn_APROPRIACAO)
+    Me.btn_ACAO.MenuItems.Add(Me.btn_MATERIAIS)
     Me.btn_ACAO.Text = "Ação"
     '
     'btn_MEDICOES
@@ -53,6 +55,10 @@ Partial Class frmOS_List
     'btn_APROPRIACAO
     '
     Me.btn_APROPRIACAO.Text = "Apropriação de Horas"
+    '
+    'btn_MATERIAIS
+    '
+    Me.btn_MATERIAIS.Text = "Materiais"
     '
     'btn_PESQUISAR
     '
@@ -89,5 +95,6 @@ Partial Class frmOS_List
   Friend WithEvents btn_ACAO As System.Windows.Forms.MenuItem
   Friend WithEvents btn_APROPRIACAO As System.Windows.Forms.MenuItem
   Friend WithEvents btn_MEDICOES As System.Windows.Forms.MenuItem
+  Friend WithEvents btn_MATERIAIS As System.Windows.Forms.MenuItem
   Friend WithEvents btn_PESQUISAR As System.Windows.Forms.MenuItem
 End Class

@@ -210,6 +210,7 @@ Public Class frmOS_List
     rTMP1.Close()
     cmdTmp1.Dispose()
 
+    dgLista_OS.TableStyles.Clear()
     dgLista_OS.TableStyles.Add(vTStyle)
     dgLista_OS.DataSource = vTable
     dgLista_OS.Refresh()
@@ -287,7 +288,7 @@ Public Class frmOS_List
         MONTA_GRID()
     End Sub
 
-    Private Sub btn_MATERIAIS_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btn_MATERIAIS_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_MATERIAIS.Click
         Dim vTela As New frmOS_MT
         cls.loadForm(vTela, Me)
     End Sub

@@ -6,13 +6,13 @@ Public Class frmOS_MT1
         vOS_CODIGO.Text = OS_CODIGO
         vOS_STATUS.Text = OS_STATUS
 
-        Call cls.Rec_Dados_DS_MT1
+        Call cls.Rec_Dados_DS_OS2
 
     End Sub
 
 
     Private Sub monta_grid()
-        dg_MATERIAIS.DataSource = cls.Rec_Dados_DS_MT1().Tables("SMIOS2")
+        dg_MATERIAIS.DataSource = cls.Rec_Dados_DS_OS2().Tables("SMIOS2")
     End Sub
 
     Private Sub btn_Sair_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_Sair.Click

@@ -159,7 +159,7 @@ Namespace System.Data.SqlServerCe
                 Catch ex As Exception
                     Throw New SqlCeException(ex.Message, ex)
                 Finally
-                    If Regex.IsMatch(CommandText, "^\s*(CREATE|DROP|ALTER)\b", RegexOptions.IgnoreCase) Then Connection.ForgetTypes()
+                    If Regex.IsMatch(If(CommandText, ""), "^\s*(CREATE|DROP|ALTER)\b", RegexOptions.IgnoreCase) Then Connection.ForgetTypes()
                 End Try
             End Using
         End Function
@@ -342,9 +342,10 @@ Namespace System.Data.SqlServerCe
 
         Public ReadOnly Property Errors As SqlCeErrorCollection
 
+        ' Mono's messages begin "SQLite error" on a line of their own; the second line says what.
         Friend Sub New(message As String, Optional inner As Exception = Nothing)
-            MyBase.New(message, inner)
-            Errors = New SqlCeErrorCollection(New List(Of SqlCeError) From {New SqlCeError(message)})
+            MyBase.New(message.Substring(If(TypeOf inner Is SqliteException, message.IndexOf(vbLf) + 1, 0)), inner)
+            Errors = New SqlCeErrorCollection(New List(Of SqlCeError) From {New SqlCeError(Me.Message)})
         End Sub
     End Class
 
@@ -368,7 +369,7 @@ Namespace System.Data.SqlServerCe
     ' turned between the two.
     Friend Module SqlCeDialect
         Private Const Opt As RegexOptions = RegexOptions.IgnoreCase Or RegexOptions.Singleline
-        Private ReadOnly ConvertDate As New Regex("\bCONVERT\s*\(\s*N?(?:VAR)?CHAR\s*\(\s*\d+\s*\)\s*,\s*([^,()]+?)\s*,\s*(1?03)\s*\)", Opt)
+        Private ReadOnly ConvertDate As New Regex("\bCONVERT\s*\(\s*N?(?:VAR)?CHAR\s*\(\s*\d+\s*\)\s*,\s*([^,()]+?)\s*,\s*(103|3)\s*\)", Opt)
         Private ReadOnly TextType As New Regex("^\s*(?:N?VARCHAR|N?CHAR|NTEXT|TEXT)\b(?:\s*\(\s*(?:\d+|MAX)\s*\))?", Opt)
         Private ReadOnly NumericType As New Regex("^\s*(?:NUMERIC|DECIMAL)\b\s*(?:\(\s*\d+\s*(?:,\s*(\d+)\s*)?\))?", Opt)
         Private ReadOnly Invariant As CultureInfo = CultureInfo.InvariantCulture
@@ -472,7 +473,7 @@ Namespace System.Data.SqlServerCe
             code = ConvertDate.Replace(code, Function(m As Match) If(m.Groups(2).Value = "3",
                 "(strftime('%d/%m/', " & m.Groups(1).Value & ") || substr(strftime('%Y', " & m.Groups(1).Value & "), 3))",
                 "strftime('%d/%m/%Y', " & m.Groups(1).Value & ")"))
-            code = Regex.Replace(code, "\bGETDATE\s*\(\s*\)", "datetime('now', 'localtime')", Opt)
+            code = Regex.Replace(code, "\bGETDATE\s*\(\s*\)", "(datetime('now', 'localtime'))", Opt)
             code = Regex.Replace(code, "\bSUBSTRING\s*\(", "substr(", Opt)
             If Not ddl Then code = Regex.Replace(code, "\bN?CHAR\s*\(", "char(", Opt)
             code = Regex.Replace(code, "\bINFORMATION_SCHEMA\s*\.\s*TABLES\b", TablesView, Opt)
@@ -487,7 +488,7 @@ Namespace System.Data.SqlServerCe
             Dim close As Integer = sql.LastIndexOf(")"c)
             If open < 0 OrElse close < open Then Return sql
             Dim items As List(Of String) = SplitTop(sql.Substring(open + 1, close - open - 1))
-            Dim identity As Boolean = items.Exists(Function(c) Regex.IsMatch(c, "^\s*\S+\s+\w+\s+IDENTITY\b", Opt))
+            Dim identity As Boolean = items.Exists(Function(c) Regex.IsMatch(c, "^\s*\S+\s+\w+\b.*\bIDENTITY\b", Opt))
             Dim cols As New List(Of String)
             For Each item As String In items
                 Dim t As String = item.Trim()

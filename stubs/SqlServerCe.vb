@@ -5,8 +5,6 @@
 ' the office system's import file use, translates it for SQLite, and gives values back typed
 ' as SQL Server Compact gives them (NUMERIC(p,s) as Decimal with s decimals, DATETIME as Date,
 ' INT as Integer).
-Option Strict On
-Option Explicit On
 
 Imports System.Collections.Generic
 Imports System.Collections.ObjectModel

@@ -76,6 +76,16 @@ Public Module Apoio
         r.Close()
     End Function
 
+    ''' <summary>Raises the control's Click, as a tap does.</summary>
+    Public Sub Clicar(ByVal c As Control)
+        GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(c, {EventArgs.Empty})
+    End Sub
+
+    ''' <summary>Raises the control's DoubleClick, as a double tap does.</summary>
+    Public Sub ClicarDuasVezes(ByVal c As Control)
+        GetType(Control).GetMethod("OnDoubleClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(c, {EventArgs.Empty})
+    End Sub
+
     ''' <summary>The grid's rows as text, cells joined by "|".</summary>
     Public Function Linhas(ByVal grade As DataGrid) As List(Of String)
         Dim t As DataTable = If(TypeOf grade.DataSource Is DataTable, grade.DataSource, Nothing)

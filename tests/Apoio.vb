@@ -68,6 +68,12 @@ Public Module Apoio
         Responder()
     End Sub
 
+    ''' <summary>Runs a statement on the test's database, as another screen would have recorded it.</summary>
+    Public Sub Gravar(ByVal sql As String)
+        Dim cmd As New SqlServerCe.SqlCeCommand(sql, cls.vCN)
+        cmd.ExecuteNonQuery()
+    End Sub
+
     ''' <summary>Runs a query on the test's database and returns its first value.</summary>
     Public Function Valor(ByVal sql As String) As Object
         Dim cmd As New SqlServerCe.SqlCeCommand(sql, cls.vCN)

@@ -17,7 +17,7 @@ Public Class ImportacaoTests
     <Fact>
     Public Sub Com_dados_existentes_pergunta_antes_e_Nao_deixa_tudo_como_esta()
         NovoBanco()
-        Valor("DELETE FROM SMIOS")
+        Gravar("DELETE FROM SMIOS")
         Dim f As New frmImpor
         f.Show()
         Responder(DialogResult.No)

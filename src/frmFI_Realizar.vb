@@ -81,7 +81,7 @@ Public Class frmFI_Realizar
     Private Sub verifica_dados()
         ok = True
         Dim msg As String = ""
-        If vFI_TEMPO_R.Text = "" Then
+        If vFI_TEMPO_R.Text.Trim = "" Then
             msg = msg & "- DURAÇÃO INVÁLIDA" & vbCrLf
             ok = False
         End If

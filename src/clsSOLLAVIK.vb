@@ -897,13 +897,13 @@ Public Class clsSOLLAVIK
             While Reader.Read
                 sTexto = ""
                 sTexto = "INSERT INTO SOLLAVIK_MOB_SS (SS_CODIGO,LOC_CODIGO,SS_TEXTO,CI_CODIGO,EF_CODIGO,TS_CODIGO,MM_CODIGO,CC_CODIGO,EO_CODIGO,SS_CONFIAB,SS_PRAZO,SS_COMENT,SS_STATUS,SRC_CODIGO,ADIC_DATA,ADIC_OPER) "
-                sTexto = sTexto & "VALUES ('" & Reader("SS_CODIGO").ToString & "','" & Reader("LOC_CODIGO").ToString & "','" & Reader("SS_TEXTO").ToString & "','" & Reader("CI_CODIGO").ToString & "','" & Reader("EF_CODIGO").ToString & "','" & Reader("TS_CODIGO").ToString & "','" & Reader("MM_CODIGO").ToString & "','" & Reader("CC_CODIGO").ToString & "','" & Reader("EO_CODIGO").ToString & "','" & Reader("SS_CONFIAB").ToString & "',"
+                sTexto = sTexto & "VALUES ('" & Reader("SS_CODIGO").ToString & "','" & Reader("LOC_CODIGO").ToString & "','" & Reader("SS_TEXTO").ToString.Replace("'", "''") & "','" & Reader("CI_CODIGO").ToString & "','" & Reader("EF_CODIGO").ToString & "','" & Reader("TS_CODIGO").ToString & "','" & Reader("MM_CODIGO").ToString & "','" & Reader("CC_CODIGO").ToString & "','" & Reader("EO_CODIGO").ToString & "','" & Reader("SS_CONFIAB").ToString & "',"
                 If tipoBD = "ORACLE" Then
                     sTexto = sTexto & "TO_DATE('" & CDate(Reader("SS_PRAZO").ToString).ToString("dd/MM/yy HH:mm:ss") & "','DD/MM/YY HH24:MI:SS'),'"
                 Else
                     sTexto = sTexto & "CAST('" & Reader("SS_PRAZO").ToString & "' AS DATETIME),'"
                 End If
-                sTexto = sTexto & Reader("SS_COMENT").ToString & "','" & Reader("SS_STATUS").ToString & "','" & Reader("SRC_CODIGO").ToString & "',"
+                sTexto = sTexto & Reader("SS_COMENT").ToString.Replace("'", "''") & "','" & Reader("SS_STATUS").ToString & "','" & Reader("SRC_CODIGO").ToString & "',"
                 If tipoBD = "ORACLE" Then
                     sTexto = sTexto & "TO_DATE('" & CDate(Reader("ADIC_DATA").ToString).ToString("dd/MM/yy HH:mm:ss") & "','DD/MM/YY HH24:MI:SS'),'"
                 Else
@@ -1322,6 +1322,7 @@ Public Class clsSOLLAVIK
         Dim temp As Object = myForm.Text
         myForm.Text = String.Empty
         frm.ShowDialog()
+        frm.Dispose()
         myForm.Text = temp
     End Sub
 

@@ -9,7 +9,6 @@ Public Class frmFI_Valores
     Dim drFI As DataRow
     Dim nRow As Integer
     Dim bOK As Boolean
-    Dim frmProv As New frmFI_Providencias
     Public CurrentRow As Integer = 0
 
     Public Sub New()
@@ -79,6 +78,7 @@ Public Class frmFI_Valores
         drFI = dsFI.Tables(0).Rows(nRow)
 
         ID = CStr(drFI("ID"))
+        LOC_CODIGO = CStr(drFI("LOC_CODIGO"))
 
         vFI_CODIGO.Text = cls.mascara_FI(FI_CODIGO)
         vLOC_CODIGO.Text = cls.f_decod("LOC_CODIGO", CStr(drFI("LOC_CODIGO")), "SMICL_COMPLETO", "LOC_TITULO")
@@ -151,7 +151,7 @@ Public Class frmFI_Valores
         ' Only A or C opens the corrective-action form; N and no selection skip it.
         If vVI_SITUAC.SelectedValue <> "N" And vVI_SITUAC.SelectedValue <> "" Then
             MsgBox("Informe uma providencia se for o caso", MsgBoxStyle.Information, "Inspeção não Normal")
-            cls.loadForm(frmProv, Me)
+            cls.loadForm(New frmFI_Providencias, Me)
 
         End If
 

@@ -49,13 +49,14 @@ Public Class frmOS_Dados
     Private Sub Monta_Form()
         drOS = dsOS.Tables(0).Rows(nRow)
 
-        ' Written back on every step so the global OS_CODIGO and LOC_CODIGO always follow the
-        ' order on screen.
+        ' Written back on every step so the global OS_CODIGO, LOC_CODIGO and OS_STATUS (set below
+        ' from the status shown) always follow the order on screen.
         OS_CODIGO = drOS("OS_CODIGO")
         LOC_CODIGO = drOS("LOC_CODIGO")
 
         vOS_CODIGO.Text = cls.mascara_OS(drOS("OS_CODIGO").ToString)
         vOS_STATUS.Text = cls.f_decod("OS_STATUS", drOS("OS_STATUS").ToString, "SMIOSST", "OS_STATU_N")
+        OS_STATUS = Trim(vOS_STATUS.Text)
         vOS_TITULO.Text = drOS("OS_TITULO").ToString
 
         vOS_CODIGO1.Text = vOS_CODIGO.Text

@@ -40,8 +40,13 @@ Public Module Apoio
             f.DialogResult = If(resposta, DialogResult.Yes)
         Else
             Telas.Add(f.GetType().Name)
-            If TypeOf resposta Is Action(Of Form) Then CType(resposta, Action(Of Form))(f)
-            f.Close()
+            ' Run from the screen's own loop, not inside Tick, so the boxes and screens it opens are
+            ' answered too; the mark is taken off so a screen shown again is answered again.
+            f.BeginInvoke(New MethodInvoker(Sub()
+                                                If TypeOf resposta Is Action(Of Form) Then CType(resposta, Action(Of Form))(f)
+                                                f.Close()
+                                                f.Tag = Nothing
+                                            End Sub))
         End If
     End Sub
 

@@ -24,22 +24,28 @@ Public Class FI_ValoresTests
     End Sub
 
     <Fact>
-    Public Sub Situacao_A_ou_C_pede_providencia_e_valor_em_branco_grava_nulo()
+    Public Sub Situacao_A_ou_C_pede_providencia_do_ponto_e_valor_em_branco_grava_nulo()
         NovoBanco()
-        FI_CODIGO = "0125001234"
+        FI_CODIGO = "0125001234" : LOC_CODIGO = "01.BOM.001"
         Dim f As New frmFI_Valores With {.CurrentRow = 1}
         f.Show()
         f.vVI_VALOR.Text = ""
         f.vVI_SITUAC.SelectedValue = "A"
-        Dim ponto As String = Nothing
-        Responder(DialogResult.OK, DialogResult.OK, New Action(Of Form)(Sub(x) ponto = ID))
+        Dim pontos As New List(Of String)
+        Dim anotar = New Action(Of Form)(Sub(x) pontos.Add(ID & "|" & CType(x, frmFI_Providencias).vLOC_CODIGO.Text))
+        Responder(DialogResult.OK, DialogResult.OK, anotar)
         f.btnOK.PerformClick()
         Assert.Equal({"Inspeção informada com sucesso", "Informe uma providencia se for o caso"}, Mensagens)
         Assert.Equal({"frmFI_Providencias"}, Telas)
-        Assert.Equal("2", ponto)
         Assert.Equal(DBNull.Value, Valor("SELECT VI_VALOR FROM SMIRI1P WHERE ID=2"))
         Assert.Equal("A", Valor("SELECT VI_SITUAC FROM SMIRI1P WHERE ID=2"))
         Assert.Equal("NÍVEL DE ÓLEO", f.vVI_CODIGO.Text)
+        f.btnProximo.PerformClick()
+        f.vVI_SITUAC.SelectedValue = "C"
+        Responder(DialogResult.OK, DialogResult.OK, anotar)
+        f.btnOK.PerformClick()
+        Assert.Equal({"frmFI_Providencias"}, Telas)
+        Assert.Equal({"2|CASA DE BOMBAS - ÁGUA BRUTA", "4|CASA DE BOMBAS - ÁGUA TRATADA"}, pontos)
         f.Close()
     End Sub
 

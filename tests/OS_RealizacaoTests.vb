@@ -109,4 +109,21 @@ Public Class OS_RealizacaoTests
         Next
         Assert.Equal(0, Valor("SELECT COUNT(*) FROM SMIOSP"))
     End Sub
+
+    <Fact>
+    Public Sub Nao_realizacao_de_ordem_programada_alcancada_com_proximo_e_recusada()
+        NovoBanco()
+        OS_CODIGO = "01004546"
+        OS_STATUS = "EXECUTADA"
+        Dim f As New frmOS_Dados
+        f.Show()
+        f.btnProximo.PerformClick()
+        Assert.Equal("PROGRAMADA", f.vOS_STATUS.Text)
+        Responder(New Action(Of Form)(Sub(t) CType(t, frmNReal).btn_ACAO.PerformClick()))
+        f.btn_NREALIZAR.PerformClick()
+        Assert.Equal({"FUNÇÃO NÃO SUPORTADA. SOMENTE PARA OS EMITIDA, EXECUTADA, PARC. EXECUTADA OU NÃO EXECUTADA"}, Mensagens)
+        Assert.Equal("2", Valor("SELECT OS_STATUS FROM SMIOS WHERE OS_CODIGO='01004554'"))
+        Assert.Equal(0, Valor("SELECT COUNT(*) FROM SMIOSP"))
+        f.Close()
+    End Sub
 End Class

@@ -14,6 +14,27 @@ Public Class PrincipalTests
     End Sub
 
     <Fact>
+    Public Sub Telas_fechadas_sao_liberadas_e_o_coletor_nao_encerra_o_programa()
+        NovoBanco()
+        Dim f As New frmPrincipal
+        f.Show()
+        Dim lista As Form = Nothing
+        Responder(New Action(Of Form)(Sub(t)
+                                          lista = t
+                                          Clicar(CType(t, frmOS_List).dgLista_OS)
+                                          ClicarDuasVezes(CType(t, frmOS_List).dgLista_OS)
+                                      End Sub))
+        f.btn_OS.PerformClick()
+        Assert.Equal({"frmOS_List", "frmOS_Dados"}, Telas)
+        Assert.True(lista.IsDisposed)
+        GC.Collect()
+        GC.WaitForPendingFinalizers()
+        f.btn_FI.PerformClick()
+        Assert.Equal({"frmFI_List"}, Telas.Skip(2))
+        f.Close()
+    End Sub
+
+    <Fact>
     Public Sub O_menu_fecha_depois_de_uma_importacao_bem_sucedida()
         NovoBanco()
         Dim f As New frmPrincipal

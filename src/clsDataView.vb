@@ -18,6 +18,7 @@ Public Class clsDataView
     End Sub
     Sub Sql(ByVal sSql As String)
         Me.sCommand = sSql
+        cls.vCmd.Parameters.Clear()
     End Sub
     ''' <summary>
     ''' Captions and widths are stored in parallel, so column i uses the i-th width given here.
@@ -29,8 +30,7 @@ Public Class clsDataView
         Me.aColumnSizes.Add(nSize)
     End Sub
     Sub AddParameter(ByVal sParameter As String, ByVal oValor As Object)
-        ' Clears earlier parameters first, so only the most recently added one is sent.
-        cls.vCmd.Parameters.Clear()
+        ' Sql clears the shared command's earlier parameters, so each one added after it is sent.
         cls.vCmd.Parameters.Add(New SqlCeParameter(sParameter, oValor))
     End Sub
     Sub Bind()

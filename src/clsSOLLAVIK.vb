@@ -126,7 +126,7 @@ Public Class clsSOLLAVIK
         Dim da As New SqlCeDataAdapter
         Dim ds As New DataSet
 
-        sSql = "Select OS2.MT_CODIGO ""Material"",MT.MT_TITULO ""Título"",OS2.OS_MT_Q_P ""Prev."",OS2.OS_MT_Q_R ""Real."",OS2.OS_MT_REQ ""Req"" from SMIOS2 OS2,SMIMT MT WHERE OS2.OS_CODIGO=@OS_CODIGO"
+        sSql = "Select OS2.MT_CODIGO ""Material"",MT.MT_TITULO ""Título"",OS2.OS_MT_Q_P ""Prev."",OS2.OS_MT_Q_R ""Real."",OS2.OS_MT_REQ ""Req"" from SMIOS2 OS2,SMIMT MT WHERE OS2.OS_CODIGO=@OS_CODIGO AND MT.MT_CODIGO=OS2.MT_CODIGO"
         vCmd.CommandText = sSql
         vCmd.Parameters.Clear()
         vCmd.Parameters.Add(New SqlCeParameter("@OS_CODIGO", OS_CODIGO))
@@ -836,9 +836,9 @@ Public Class clsSOLLAVIK
                 sTexto = sTexto & IIf(Reader("FI_VAR").ToString.Trim = "", "NULL", Reader("FI_VAR").ToString) & "," & IIf(Reader("FI_VAR_AT").ToString.Trim = "", "NULL", Reader("FI_VAR_AT").ToString) & ",'"
                 sTexto = sTexto & Reader("FI_STATUS").ToString.Trim & "','"
                 If tipoBD = "ORACLE" Then
-                    sTexto = sTexto & Replace(Replace(Replace(Reader("FI_OBS"), "'", "''"), Chr(13), "'||CHR(13)||'"), Chr(10), "'||CHR(10)||'")
+                    sTexto = sTexto & Replace(Replace(Replace(Reader("FI_OBS").ToString, "'", "''"), Chr(13), "'||CHR(13)||'"), Chr(10), "'||CHR(10)||'")
                 Else
-                    sTexto = sTexto & Replace(Replace(Replace(Reader("FI_OBS"), "'", "''"), Chr(13), "'+CHAR(13)+'"), Chr(10), "'+CHAR(10)+'")
+                    sTexto = sTexto & Replace(Replace(Replace(Reader("FI_OBS").ToString, "'", "''"), Chr(13), "'+CHAR(13)+'"), Chr(10), "'+CHAR(10)+'")
                 End If
                 sTexto = sTexto & "')"
                 Arquivo.WriteLine(sTexto)
@@ -899,7 +899,7 @@ Public Class clsSOLLAVIK
                 sTexto = "INSERT INTO SOLLAVIK_MOB_SS (SS_CODIGO,LOC_CODIGO,SS_TEXTO,CI_CODIGO,EF_CODIGO,TS_CODIGO,MM_CODIGO,CC_CODIGO,EO_CODIGO,SS_CONFIAB,SS_PRAZO,SS_COMENT,SS_STATUS,SRC_CODIGO,ADIC_DATA,ADIC_OPER) "
                 sTexto = sTexto & "VALUES ('" & Reader("SS_CODIGO").ToString & "','" & Reader("LOC_CODIGO").ToString & "','" & Reader("SS_TEXTO").ToString.Replace("'", "''") & "','" & Reader("CI_CODIGO").ToString & "','" & Reader("EF_CODIGO").ToString & "','" & Reader("TS_CODIGO").ToString & "','" & Reader("MM_CODIGO").ToString & "','" & Reader("CC_CODIGO").ToString & "','" & Reader("EO_CODIGO").ToString & "','" & Reader("SS_CONFIAB").ToString & "',"
                 If tipoBD = "ORACLE" Then
-                    sTexto = sTexto & "TO_DATE('" & CDate(Reader("SS_PRAZO").ToString).ToString("dd/MM/yy HH:mm:ss") & "','DD/MM/YY HH24:MI:SS'),'"
+                    sTexto = sTexto & If(Reader("SS_PRAZO").ToString = "", "NULL", "TO_DATE('" & CDate(Reader("SS_PRAZO").ToString).ToString("dd/MM/yy HH:mm:ss") & "','DD/MM/YY HH24:MI:SS')") & ",'"
                 Else
                     sTexto = sTexto & "CAST('" & Reader("SS_PRAZO").ToString & "' AS DATETIME),'"
                 End If
@@ -944,7 +944,7 @@ Public Class clsSOLLAVIK
             NTotal = 0
             Arquivo = New StreamReader(sFile, System.Text.Encoding.Default)
             sSql = Arquivo.ReadLine
-            While sSql <> Nothing
+            While sSql IsNot Nothing
                 NTotal = NTotal + 1
                 sSql = Arquivo.ReadLine
             End While
@@ -957,11 +957,11 @@ Public Class clsSOLLAVIK
             sSql = Arquivo.ReadLine
             Conta = 0
 
-            While sSql <> Nothing
+            While sSql IsNot Nothing
                 Application.DoEvents()
                 vCmd.CommandText = sSql
                 Try
-                    vCmd.ExecuteNonQuery()
+                    If sSql.Trim <> "" Then vCmd.ExecuteNonQuery()
                 Catch ex As SqlCeException
                     If Left(sSql.Trim, 4) <> "DROP" Then
                         If Not File.Exists(vLog) Then iAlerta = File.CreateText(vLog)
@@ -985,6 +985,8 @@ Public Class clsSOLLAVIK
             End While
             If Botao.Text = "Cancelando" Then
                 MsgBox("Importação cancelada pelo usuário", 16, "Atenção!")
+                If Not iAlerta Is Nothing Then iAlerta.Close()
+                Arquivo.Close()
                 Exit Function
             End If
             If Not iAlerta Is Nothing Then iAlerta.Close()

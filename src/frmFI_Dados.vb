@@ -123,12 +123,12 @@ Partial Public Class frmFI_Dados
         vFI_TIPO.Text = IIf(drFI("FI_TIPO") = "1", "OPERANDO", IIf(drFI("FI_TIPO") = "2", "DESMONTADO", ""))
         vMM_CODIGO.Text = cls.f_decod("MM_CODIGO", drFI("MM_CODIGO"), "SMIMM", "MM_TITULO")
 
-        vFI_SEM_P.Text = cls.mascara_semana(drFI("FI_SEM_P"))
-        vFI_TEMPO_P.Text = drFI("FI_TEMPO_P")
+        vFI_SEM_P.Text = cls.mascara_semana(drFI("FI_SEM_P").ToString)
+        vFI_TEMPO_P.Text = drFI("FI_TEMPO_P").ToString
 
-        vFM_NOME.Text = CType(drFI("FM_NOME"), String)
+        vFM_NOME.Text = drFI("FM_NOME").ToString
 
-        vFI_TEMPO_R.Text = drFI("FI_TEMPO_R")
+        vFI_TEMPO_R.Text = drFI("FI_TEMPO_R").ToString
 
 
         ' These bounds keep nRow inside the table when the arrow buttons step it.

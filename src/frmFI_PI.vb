@@ -8,6 +8,9 @@ Public Class frmFI_PI
     End Sub
     Private Sub monta_grid()
         dgPontos.DataSource = cls.Rec_Dados_DS_PI().Tables("SMIRI1P")
+        dgPontos.Enabled = dgPontos.DataSource.Rows.Count > 0
+        btnPopValores.Enabled = dgPontos.Enabled
+        btnPopProvidencias.Enabled = dgPontos.Enabled
     End Sub
 
     Private Sub btnSair_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSair.Click
@@ -27,6 +30,7 @@ Public Class frmFI_PI
         ' The row index goes in and comes back so the position the values form ended on is kept.
         Me.nRow = x.CurrentRow
         monta_grid()
+        dgPontos.CurrentRowIndex = nRow
 
     End Sub
 

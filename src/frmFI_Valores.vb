@@ -134,6 +134,8 @@ Public Class frmFI_Valores
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Erro")
+            cls.vCmd.Parameters.Clear()
+            Exit Sub
         End Try
         cls.vCmd.Parameters.Clear()
 

@@ -38,8 +38,8 @@ Public Class frmIReal
             vTS_CODIGO.SelectedValue = Reader("TS_CODIGO")
             vCI_CODIGO.SelectedValue = Reader("CI_CODIGO")
             vEF_CODIGO.SelectedValue = Reader("EF_CODIGO")
-            vCT_NOME_R.Text = Trim(Reader("CT_NOME_R"))
-            vOS_OBS.Text = Trim(Reader("OS_OBS"))
+            vCT_NOME_R.Text = Trim(Reader("CT_NOME_R").ToString)
+            vOS_OBS.Text = Trim(Reader("OS_OBS").ToString)
         End If
         Reader.Close()
     End Sub

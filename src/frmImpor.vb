@@ -52,9 +52,7 @@ Public Class frmImpor
 
     Private Sub btnProcurar_Click1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnProcurar.Click
 
-        Me.fldImport.ShowDialog()
-
-        If Me.fldImport.FileName <> "" Then
+        If Me.fldImport.ShowDialog() = DialogResult.OK And Me.fldImport.FileName <> "" Then
             Me.txtArquivo.Text = Me.fldImport.FileName
         End If
 

@@ -12,7 +12,7 @@ Partial Public Class frmOS_AP
         vOS_AP_FIM.Value = Format(Now(), "dd/MM/yy 00:00:00")
         vOS_DATA.Value = Now()
         Call MONTA_GRID()
-        Dim ret As Integer = cls.Contar("OS_CODIGO", "SMIOSAP")
+        Dim ret As Integer = dgApontamentos.DataSource.Rows.Count
         If ret > 0 Then
             dgApontamentos.Enabled = True
         Else
@@ -57,6 +57,7 @@ Partial Public Class frmOS_AP
 
     Public Sub MONTA_GRID()
         dgApontamentos.DataSource = cls.Rec_Dados_DS_AP(CStr(vOS_CODIGO.SelectedValue)).Tables("SMIOSAP")
+        dgApontamentos.Enabled = dgApontamentos.DataSource.Rows.Count > 0
     End Sub
 
     Private Sub list_TA()
@@ -198,6 +199,8 @@ Partial Public Class frmOS_AP
     ByVal e As System.EventArgs) _
     Handles vOS_CODIGO.SelectedIndexChanged
         Call MONTA_GRID()
+        btnALTERAR_AP.Enabled = False
+        btnEXCLUIR_AP.Enabled = False
     End Sub
 
 End Class

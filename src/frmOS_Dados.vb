@@ -124,12 +124,12 @@ Public Class frmOS_Dados
             tcEquipS = vHERA.Split(New [Char]() {Chr(10)})
 
             For Each vH In tcEquipS
-                ' Blank lines are skipped; every other line must contain a colon.
+                ' Blank lines are skipped; a line with no colon goes whole into the value.
                 If vH.Trim <> "" Then
                     nRowE = tbEquip.NewRow
 
                     With nRowE
-                        .Item(0) = vH.Substring(0, vH.IndexOf(":"))
+                        .Item(0) = vH.Substring(0, Math.Max(vH.IndexOf(":"), 0))
                         .Item(1) = vH.Substring(vH.IndexOf(":") + 1)
                     End With
                     tbEquip.Rows.Add(nRowE)

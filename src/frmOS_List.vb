@@ -138,7 +138,7 @@ Public Class frmOS_List
       Dim N As Object = 0
       While rTMP3.Read()
         ' A task counts as pending only when TR_OK is neither "S" nor "N".
-        If rTMP3("TR_OK") <> "S" And rTMP3("TR_OK") <> "N" Then
+        If rTMP3("TR_OK").ToString <> "S" And rTMP3("TR_OK").ToString <> "N" Then
           N += 1
         End If
       End While

@@ -53,6 +53,7 @@ Public Class frmOS_MD
         a.AddColumn("ID", 0)
 
         a.Bind()
+        dgMedicoes.Enabled = dgMedicoes.DataSource.Rows.Count > 0
 
     End Sub
 
@@ -106,8 +107,8 @@ Public Class frmOS_MD
             ' unchecked, and Ok then saves "".
             Me.vMD_STATUS_INF_OK.Checked = IIf(varcmd2.Item("MD_STATUS").ToString() = "OK", True, False)
             Me.vMD_STATUS_INF_NOK.Checked = IIf(varcmd2.Item("MD_STATUS").ToString() = "Não OK", True, False)
-            Me.vMD_REFER_INF.Text = varcmd2.Item("MD_REFER")
-            Me.vMD_PROVIDENCIA_INF.Text = varcmd2.Item("MD_PROVIDENCIA")
+            Me.vMD_REFER_INF.Text = varcmd2.Item("MD_REFER").ToString()
+            Me.vMD_PROVIDENCIA_INF.Text = varcmd2.Item("MD_PROVIDENCIA").ToString()
             ' acao is set only here, so when no row is found, Ok returns to the grid without
             ' saving.
             acao = "V"

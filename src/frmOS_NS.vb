@@ -19,7 +19,7 @@ Public Class frmOS_NS
         ' empty.
         If Registro.Read Then
             vOS_CODIGO.Text = CStr(cls.mascara_OS(CStr(Registro("OS_CODIGO"))))
-            vOS_NORMAS.Text = CStr(Registro("OS_NORMAS"))
+            vOS_NORMAS.Text = Registro("OS_NORMAS").ToString
             vOS_STATUS.Text = CStr(Registro("OS_STATU_N"))
         End If
         Registro.Close()

@@ -119,6 +119,7 @@ Public Class frmSS_Nova
                 vCC_CODIGO.SelectedValue = dr("OS_CCA").ToString
                 vEO_CODIGO.SelectedValue = dr("OS_UO_P").ToString
             End If
+            dr.Close()
 
         End If
 

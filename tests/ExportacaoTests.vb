@@ -16,6 +16,8 @@ Public Class ExportacaoTests
         cls.Insere_Apontamentos("01004513", "2026-12-14", "1001", "01", 8.3, 12.15)
         cls.Informar_Real("01004521", "EMITIDA", "C", "001", "0001", "JOSE", "OK", False)
         Gravar("UPDATE SMISS SET SS_TEXTO='Vazamento d''água no selo',SS_COMENT='Infiltração d''água no painel' WHERE SS_CODIGO='SS_1'")
+        Gravar("UPDATE SMISS SET SS_PRAZO=NULL WHERE SS_CODIGO='SS_2'")
+        Gravar("UPDATE SMIFI SET FI_OBS=NULL")
         Dim linhas = Exportar("ORACLE")
         Assert.Equal(8, linhas.Count(Function(l) l.StartsWith("CREATE TABLE SOLLAVIK_MOB_")))
         Assert.Contains("INSERT INTO SOLLAVIK_MOB_OSAP (OS_CODIGO,OS_DATA,FN_CODIGO,TA_CODIGO,OS_AP_INI,OS_AP_FIM) VALUES ('01004513',TO_DATE('14/12/26 00:00:00','DD/MM/YY HH24:MI:SS'),'1001','01',8.30,12.15)", linhas)
@@ -25,6 +27,7 @@ Public Class ExportacaoTests
         Assert.Contains("'Vazamento d''água no selo'", ss)
         Assert.Contains("'Infiltração d''água no painel'", ss)
         Assert.Equal(0, ss.Count(Function(c) c = "'"c) Mod 2)
+        Assert.Contains("'03',NULL,''", linhas.Single(Function(l) l.Contains("VALUES ('SS_2',")))
     End Sub
 
     <Fact>

@@ -29,5 +29,10 @@ Public Class FI_PontosTests
         Assert.Equal({"01.BOM.002", "003", "MANÔMETRO", "4"}, {LOC_CODIGO, VI_CODIGO, MI_TITULO, ID})
         Assert.Equal("01.BOM.002|PRESSÃO|MANÔMETRO||M|4", Linhas(f.dgPontos)(3))
         f.Close()
+        Gravar("DELETE FROM SMIRI1P")
+        f = New frmFI_PI
+        f.Show()
+        Assert.Equal({False, False, False}, {f.dgPontos.Enabled, f.btnPopValores.Enabled, f.btnPopProvidencias.Enabled})
+        f.Close()
     End Sub
 End Class

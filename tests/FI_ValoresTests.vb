@@ -50,6 +50,22 @@ Public Class FI_ValoresTests
     End Sub
 
     <Fact>
+    Public Sub Gravacao_recusada_avisa_so_o_erro_e_fica_no_ponto()
+        NovoBanco()
+        Gravar("CREATE TRIGGER RECUSA BEFORE UPDATE ON SMIRI1P BEGIN SELECT RAISE(ABORT, 'valor recusado'); END")
+        FI_CODIGO = "0125001234"
+        Dim f As New frmFI_Valores
+        f.Show()
+        f.vVI_VALOR.Text = "61"
+        Responder()
+        f.btnOK.PerformClick()
+        Assert.Single(Mensagens)
+        Assert.Contains("valor recusado", Mensagens(0))
+        Assert.Equal({"TEMPERATURA", "61"}, {f.vVI_CODIGO.Text, f.vVI_VALOR.Text})
+        f.Close()
+    End Sub
+
+    <Fact>
     Public Sub Ok_no_ultimo_ponto_fecha_a_tela()
         NovoBanco()
         FI_CODIGO = "0125001234"

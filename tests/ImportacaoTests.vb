@@ -6,6 +6,9 @@ Public Class ImportacaoTests
         Dim f As New frmImpor
         f.Show()
         Responder()
+        Clicar(f.btnProcurar)
+        Assert.Equal(1, Telas.Count)
+        Assert.Equal(cls.AppPath & "\SOLLAVIK_IMPORT.DAT", f.txtArquivo.Text)
         f.btn_IMPORTAR.PerformClick()
         Assert.Equal({"Dados importados com sucesso"}, Mensagens)
         Assert.True(f.Importado)
@@ -36,7 +39,7 @@ Public Class ImportacaoTests
     Public Sub Uma_instrucao_com_erro_vai_para_o_log_e_um_arquivo_ausente_e_avisado()
         NovoBanco()
         Dim arquivo As String = Path.GetTempFileName()
-        File.WriteAllLines(arquivo, {"DROP TABLE NAO_EXISTE", "INSERT INTO NAO_EXISTE (A) VALUES (1)", "UPDATE SMIOS SET OS_TITULO='X'"})
+        File.WriteAllLines(arquivo, {"DROP TABLE NAO_EXISTE", "INSERT INTO NAO_EXISTE (A) VALUES (1)", "", "UPDATE SMIOS SET OS_TITULO='X'"})
         Dim f As New frmImpor
         f.Show()
         f.txtArquivo.Text = arquivo

@@ -12,6 +12,11 @@ Public Class OS_ApropriacaoTests
         f.btnINSERIR_AP.PerformClick()
         Assert.Empty(Mensagens)
         Assert.Equal({"1001|01|10/12/26|9,10|14,40|1", "1001|02|" & Format(Now, "dd/MM/yy") & "|15,05|18,30|2"}, Linhas(f.dgApontamentos))
+        ' Another order, here one with no hours, leaves nothing loaded to change or delete.
+        f.dgApontamentos.CurrentCell = New DataGridCell(0, 0)
+        Clicar(f.dgApontamentos)
+        f.vOS_CODIGO.SelectedValue = "01004513"
+        Assert.Equal({False, False, False}, {f.btnALTERAR_AP.Enabled, f.btnEXCLUIR_AP.Enabled, f.dgApontamentos.Enabled})
         f.Close()
     End Sub
 

@@ -2,12 +2,14 @@ Public Class OS_DadosTests
     <Fact>
     Public Sub Mostra_a_ordem_nas_abas_e_passa_para_a_seguinte_e_a_anterior()
         NovoBanco()
+        Gravar("UPDATE SMIEQP SET SRC_FICHA=SRC_FICHA||'" & vbLf & "Revisado em 2025' WHERE SRC_CODIGO='BB-101'")
         OS_CODIGO = "01004513"
         Dim f As New frmOS_Dados
         f.Show()
         Assert.Equal({"01:00451-3", "EMITIDA", "TROCA DE ROLAMENTOS BOMBA BB-101", "PREVENTIVA", "DESGASTE NATURAL", "VIBRAÇÃO EXCESSIVA", "MECÂNICA", "MECÂNICO", "CASA DE BOMBAS - ÁGUA BRUTA"},
                      {f.vOS_CODIGO.Text, f.vOS_STATUS.Text, f.vOS_TITULO.Text, f.vOS_TIPO.Text, f.vOS_CAUSA.Text, f.vOS_EFEITO.Text, f.vOS_MODALIDADE.Text, f.vOS_SERVICO.Text, f.vLOC_CODIGO.Text})
         Assert.Contains("Modelo|Meganorm 80-250", Linhas(f.dgEquipamento))
+        Assert.Contains("|Revisado em 2025", Linhas(f.dgEquipamento))
         Assert.Contains("Hora Inicial|08:00|00:00", Linhas(f.dgPrevReal))
         Assert.Contains("PRIORIDADE|ALTA", Linhas(f.dgAdicionais))
         Assert.False(f.btnAnterior.Enabled)

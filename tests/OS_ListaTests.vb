@@ -2,6 +2,7 @@ Public Class OS_ListaTests
     <Fact>
     Public Sub Lista_as_ordens_com_as_pendencias_e_abre_os_dados_no_duplo_clique()
         NovoBanco()
+        Gravar("UPDATE SMIOST SET TR_OK=NULL WHERE OS_CODIGO='01004513' AND TR_NUM='001'")
         Dim f As New frmOS_List
         f.Show()
         Assert.Contains("01004513|TROCA DE ROLAMENTOS BOMBA BB-101|EMITIDA|5|3|3|3|1", Linhas(f.dgLista_OS))

@@ -59,6 +59,12 @@ Public Class OS_MedicoesTests
         f.cmbFiltrar.SelectedIndex = 2
         f.vOS_CODIGO.SelectedValue = "CL-01"
         Assert.Equal({"Flange de saída", "Pressão de teste"}, Pontos(f))
+        Assert.True(f.dgMedicoes.Enabled)
+        f.cmbFiltrar.SelectedIndex = 0
+        Gravar("DELETE FROM SMIOSMD WHERE OS_CODIGO='01004521'")
+        f.vOS_CODIGO.SelectedValue = "01004521"
+        Assert.Empty(Linhas(f.dgMedicoes))
+        Assert.False(f.dgMedicoes.Enabled)
         f.Close()
     End Sub
 

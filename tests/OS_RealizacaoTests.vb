@@ -2,6 +2,7 @@ Public Class OS_RealizacaoTests
     <Fact>
     Public Sub Informar_realizacao_grava_status_5_e_a_linha_de_exportacao()
         NovoBanco()
+        Gravar("UPDATE SMIOS SET CT_NOME_R=NULL,OS_OBS=NULL WHERE OS_CODIGO='01004513'")
         OS_CODIGO = "01004513"
         OS_STATUS = "EMITIDA"
         Dim f As New frmIReal

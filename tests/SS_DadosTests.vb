@@ -24,9 +24,12 @@ Public Class SS_DadosTests
     <Fact>
     Public Sub Eliminar_pergunta_e_com_Sim_apaga_a_SS_mostrada()
         NovoBanco()
+        Gravar("UPDATE SMISS SET SS_STATUS='9' WHERE SS_CODIGO='SS_1'")
         SS_CODIGO = "SS_1"
         Dim f As New frmSS_Dados
         f.Show()
+        ' A status missing from SMISSST shows blank, on the request asked for.
+        Assert.Equal({"SS_1", ""}, {f.vSS_CODIGO.Text, f.vSS_STATUS.Text})
         Responder(DialogResult.No)
         f.btn_ACAO.PerformClick()
         Assert.Equal({"Deseja excluir essa SS?"}, Mensagens)

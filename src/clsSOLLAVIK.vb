@@ -983,14 +983,12 @@ Public Class clsSOLLAVIK
                 sSql = Arquivo.ReadLine
                 Mensagem.Text = "Importando " & Trim(Conta) & " de " & Trim(NTotal) & " registros..."
             End While
-            If Botao.Text = "Cancelando" Then
-                MsgBox("Importação cancelada pelo usuário", 16, "Atenção!")
-                If Not iAlerta Is Nothing Then iAlerta.Close()
-                Arquivo.Close()
-                Exit Function
-            End If
             If Not iAlerta Is Nothing Then iAlerta.Close()
             Arquivo.Close()
+            If Botao.Text = "Cancelando" Then
+                MsgBox("Importação cancelada pelo usuário", 16, "Atenção!")
+                Exit Function
+            End If
             Botao.Text = "Importar"
             If Not File.Exists(vLog) Then
                 MsgBox("Dados importados com sucesso", 48, "Concluído")

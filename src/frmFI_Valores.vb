@@ -134,10 +134,10 @@ Public Class frmFI_Valores
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Erro")
-            cls.vCmd.Parameters.Clear()
             Exit Sub
+        Finally
+            cls.vCmd.Parameters.Clear()
         End Try
-        cls.vCmd.Parameters.Clear()
 
         MsgBox("Inspeção informada com sucesso", MsgBoxStyle.Information, "Concluído")
 

@@ -11,13 +11,8 @@ Partial Public Class frmOS_AP
         vOS_AP_INI.Value = Format(Now(), "dd/MM/yy 00:00:00")
         vOS_AP_FIM.Value = Format(Now(), "dd/MM/yy 00:00:00")
         vOS_DATA.Value = Now()
+        ' MONTA_GRID also enables the grid only when the chosen order has entries.
         Call MONTA_GRID()
-        Dim ret As Integer = dgApontamentos.DataSource.Rows.Count
-        If ret > 0 Then
-            dgApontamentos.Enabled = True
-        Else
-            dgApontamentos.Enabled = False
-        End If
         vOS_CODIGO.Focus()
 
     End Sub

@@ -34,7 +34,7 @@ Public Class clsSOLLAVIK
                 vCmd.Connection = vCN
                 vConectado = True
             Catch ex As Exception
-                MsgBox("CONEXÃO ABERTA POR OUTRA APLICAÇÃO", 16)
+                MsgBox("CONEXÃO ABERTA POR OUTRA APLICAÇÃO", MsgBoxStyle.Critical)
                 vConectado = False
             End Try
         End If
@@ -57,14 +57,14 @@ Public Class clsSOLLAVIK
         Try
             vCmd.ExecuteNonQuery()
         Catch ex As SqlCeException
-            MsgBox(ex.Errors(0).Message + Chr(10) & sSql, 16, "Erro")
+            MsgBox(ex.Errors(0).Message + vbLf & sSql, MsgBoxStyle.Critical, "Erro")
         End Try
     End Sub
     Public Sub Desconecta_Banco()
         Try
             vCN.Close()
         Catch ex As Exception
-            MsgBox(ex.Message, 16, "Erro")
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "Erro")
         End Try
         vConectado = False
     End Sub
@@ -75,7 +75,7 @@ Public Class clsSOLLAVIK
         sFile = "SOLLAVIK_EXPORT.DAT"
         fiArquivo = New FileInfo(sFile)
         If fiArquivo.Exists = True Then
-            If MsgBox("Arquivo de Dados para exportação já existente. Deseja Sobrescrever?", 36, "Exportar") = 6 Then
+            If MsgBox("Arquivo de Dados para exportação já existente. Deseja Sobrescrever?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Exportar") = MsgBoxResult.Yes Then
                 fiArquivo.Delete()
             End If
         End If
@@ -87,7 +87,7 @@ Public Class clsSOLLAVIK
         Try
             File.Delete(vBanco)
         Catch ex As Exception
-            MsgBox(ex.Message, 16, "Erro")
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "Erro")
         End Try
     End Sub
     Public Function Rec_Dados_DS_MT() As DataSet
@@ -162,7 +162,7 @@ Public Class clsSOLLAVIK
             da.SelectCommand = vCmd
             da.Fill(ds, "SMIOSAP")
         Catch ex As SqlCeException
-            MsgBox(ex.Message, 16, "Erro")
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "Erro")
         End Try
         Return ds
     End Function
@@ -191,7 +191,7 @@ Public Class clsSOLLAVIK
             da.SelectCommand = vCmd
             da.Fill(ds, "SMIOST")
         Catch ex As Exception
-            MsgBox(ex.Message, 16, "Erro")
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "Erro")
         End Try
         Return ds
     End Function
@@ -207,7 +207,7 @@ Public Class clsSOLLAVIK
             da.SelectCommand = vCmd
             da.Fill(ds, "SMIOSMD")
         Catch ex As SqlCeException
-            MsgBox(ex.Errors(0).Message, 16, "Erro")
+            MsgBox(ex.Errors(0).Message, MsgBoxStyle.Critical, "Erro")
         End Try
         Return ds
     End Function
@@ -223,7 +223,7 @@ Public Class clsSOLLAVIK
             da.SelectCommand = vCmd
             da.Fill(ds, "SMIOSAP")
         Catch ex As Exception
-            MsgBox(ex.Message, 16, "Erro")
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "Erro")
             Return Nothing
         End Try
         Return ds
@@ -244,7 +244,7 @@ Public Class clsSOLLAVIK
         Try
             da.Fill(ds, "SMIOS")
         Catch ex As SqlCeException
-            MsgBox(ex.Errors(0).Message, 16, "Erro")
+            MsgBox(ex.Errors(0).Message, MsgBoxStyle.Critical, "Erro")
         End Try
         Return ds
     End Function
@@ -260,7 +260,7 @@ Public Class clsSOLLAVIK
         Try
             da.Fill(ds, "SMIFI")
         Catch ex As SqlCeException
-            MsgBox(ex.Errors(0).Message, 16, "Erro")
+            MsgBox(ex.Errors(0).Message, MsgBoxStyle.Critical, "Erro")
         End Try
         Return ds
     End Function
@@ -292,7 +292,7 @@ Public Class clsSOLLAVIK
             da.Fill(ds, "SMIRI1P")
             Return ds
         Catch ex As Exception
-            MsgBox(ex.Message, 16, "Erro")
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "Erro")
             Return Nothing
         End Try
     End Function
@@ -430,7 +430,7 @@ Public Class clsSOLLAVIK
                 vExiste = True
             End If
         Catch ex As Exception
-            MsgBox("Usuário e/ou funcionário não encontrado ou funcionário não indicado no usuário", 16)
+            MsgBox("Usuário e/ou funcionário não encontrado ou funcionário não indicado no usuário", MsgBoxStyle.Critical)
             Return False
         End Try
         Reader.Close()
@@ -443,7 +443,7 @@ Public Class clsSOLLAVIK
             Try
                 Reader = vCmd.ExecuteReader
             Catch ex As Exception
-                MsgBox(ex.Message, 16, "Erro")
+                MsgBox(ex.Message, MsgBoxStyle.Critical, "Erro")
                 Return False
             End Try
             vExiste = Reader.Read
@@ -986,20 +986,20 @@ Public Class clsSOLLAVIK
             If Not iAlerta Is Nothing Then iAlerta.Close()
             Arquivo.Close()
             If Botao.Text = "Cancelando" Then
-                MsgBox("Importação cancelada pelo usuário", 16, "Atenção!")
+                MsgBox("Importação cancelada pelo usuário", MsgBoxStyle.Critical, "Atenção!")
                 Exit Function
             End If
             Botao.Text = "Importar"
             If Not File.Exists(vLog) Then
-                MsgBox("Dados importados com sucesso", 48, "Concluído")
+                MsgBox("Dados importados com sucesso", MsgBoxStyle.Exclamation, "Concluído")
 
                 Return True
             Else
-                MsgBox("Houve erro na importação dos dados, verifique o arquivo " & vLog, 16, "Erro")
+                MsgBox("Houve erro na importação dos dados, verifique o arquivo " & vLog, MsgBoxStyle.Critical, "Erro")
                 Return False
             End If
         Else
-            MsgBox("Arquivo de importação não foi encontrado", 16, "Erro")
+            MsgBox("Arquivo de importação não foi encontrado", MsgBoxStyle.Critical, "Erro")
             Return False
         End If
 
@@ -1061,7 +1061,7 @@ Public Class clsSOLLAVIK
             Combo.DisplayMember = Display
             Combo.DataSource = tData
         Catch ex As SqlCeException
-            MsgBox(ex.Message, 16, "Erro")
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "Erro")
         End Try
     End Sub
 
@@ -1069,7 +1069,7 @@ Public Class clsSOLLAVIK
         Dim par(99) As SqlCeParameter
 
         If vOS_STATUS = "PLANEJADA" Or vOS_STATUS = "PROGRAMADA" Then
-            MsgBox("FUNÇÃO NÃO SUPORTADA. SOMENTE PARA OS EMITIDA, EXECUTADA, PARC. EXECUTADA OU NÃO EXECUTADA", 16, "Erro")
+            MsgBox("FUNÇÃO NÃO SUPORTADA. SOMENTE PARA OS EMITIDA, EXECUTADA, PARC. EXECUTADA OU NÃO EXECUTADA", MsgBoxStyle.Critical, "Erro")
             Return False
         End If
         sSql = "UPDATE SMIOS SET MN_CODIGO=@MN_CODIGO,OS_STATUS='7',OS_SEM_R=NULL,OS_DATA_R=NULL,MODI_OPER=@USUARIO,MODI_DATA=GETDATE() WHERE OS_CODIGO=@OS_CODIGO "
@@ -1177,7 +1177,7 @@ Public Class clsSOLLAVIK
             End If
             Reader.Close()
         Catch ex As Exception
-            MsgBox(ex.Message, 16, "Erro")
+            MsgBox(ex.Message, MsgBoxStyle.Critical, "Erro")
             oRetorno = Nothing
         End Try
         Return oRetorno

@@ -10,6 +10,6 @@ Public Class frmExportar
 
     Private Sub btnEXPORTAR_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEXPORTAR.Click
         cls.Exportar_OS(cboBanco.Text, prgExport, lblMensagem)
-        MsgBox("Dados exportados com sucesso", 48, "Concluído")
+        MsgBox("Dados exportados com sucesso", MsgBoxStyle.Exclamation, "Concluído")
     End Sub
 End Class

@@ -10,13 +10,13 @@ Public Class frmLogin
             cls.Conecta_Banco()
             Select Case cls.Verifica_Login(txtUSUARIO.Text, txtFUNCIONARIO.Text)
                 Case "1"
-                    MsgBox("Usuário não encontrado", 16, "Erro")
+                    MsgBox("Usuário não encontrado", MsgBoxStyle.Critical, "Erro")
                     Exit Sub
                 Case "2"
-                    MsgBox("Funcionário não encontrado", 16, "Erro")
+                    MsgBox("Funcionário não encontrado", MsgBoxStyle.Critical, "Erro")
                     Exit Sub
                 Case "3"
-                    MsgBox("Funcionário não indicado no usuário", 16, "Erro")
+                    MsgBox("Funcionário não indicado no usuário", MsgBoxStyle.Critical, "Erro")
                     Exit Sub
             End Select
             ReUSUARIO = txtUSUARIO.Text

@@ -54,7 +54,7 @@ Public Class frmNReal
         pMN_CODIGO = Me.vMN_CODIGO.SelectedIndex
         ' -1 means no reason is selected, so nothing is recorded.
         If pMN_CODIGO = -1 Then
-            MsgBox("MOTIVO N.EXEC. INVÁLIDO", 16, "Atenção")
+            MsgBox("MOTIVO N.EXEC. INVÁLIDO", MsgBoxStyle.Critical, "Atenção")
             Exit Sub
         End If
         ' OS_STATUS becomes "NÃO EXECUTADA" and the form closes only when recording succeeds;

@@ -45,8 +45,8 @@ Partial Public Class frmOS_AP
             ok = False
         End If
         If ok = False Then
-            ' Style 16 shows the critical icon; every failed check is listed in one message.
-            MsgBox(msg, 16)
+            ' Every failed check is listed in one message.
+            MsgBox(msg, MsgBoxStyle.Critical)
         End If
     End Sub
 
@@ -102,7 +102,7 @@ Partial Public Class frmOS_AP
             btnALTERAR_AP.Enabled = True
             btnEXCLUIR_AP.Enabled = True
         Else
-            MsgBox("APONTAMENTO INEXISTENTE", 16)
+            MsgBox("APONTAMENTO INEXISTENTE", MsgBoxStyle.Critical)
             btnALTERAR_AP.Enabled = False
             btnEXCLUIR_AP.Enabled = False
         End If
@@ -159,9 +159,8 @@ Partial Public Class frmOS_AP
 
     Private Sub btnEXCLUIR_AP_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnEXCLUIR_AP.Click
         Dim check_table As String = dgApontamentos.Item(dgApontamentos.CurrentRowIndex, 5)
-        ' Style 36 is Yes/No buttons with the question icon; nothing is deleted unless Yes is
-        ' chosen.
-        If MsgBox("Deseja realmente excluir?", 36, "Atenção!") = MsgBoxResult.Yes Then
+        ' Nothing is deleted unless Yes is chosen.
+        If MsgBox("Deseja realmente excluir?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Atenção!") = MsgBoxResult.Yes Then
             cls.Exclui_Apontamentos(check_table)
             atualiza_tela()
             btnALTERAR_AP.Enabled = False

@@ -27,7 +27,7 @@ Public Class frmOS_FR
         Try
             cls.vCmd.ExecuteNonQuery()
         Catch Exp As Exception
-            MsgBox(Exp.Message, 16, "Erro")
+            MsgBox(Exp.Message, MsgBoxStyle.Critical, "Erro")
         End Try
         pnInformar.Hide()
         ' The hidden panel is parked just below the grid, 35+193=228.

@@ -100,7 +100,7 @@ Public Class frmOS_MD
 
         varcmd2 = cls.vCmd.ExecuteReader
         If varcmd2.Read Then
-            Me.vMD_PONTO_INF.Text = varcmd2.Item("MD_PONTO").ToString() & (Chr(13) & Chr(10)) & varcmd2.Item("VI_TITULO").ToString() & (Chr(13) & Chr(10)) & varcmd2.Item("MI_TITULO").ToString()
+            Me.vMD_PONTO_INF.Text = varcmd2.Item("MD_PONTO").ToString() & vbCrLf & varcmd2.Item("VI_TITULO").ToString() & vbCrLf & varcmd2.Item("MI_TITULO").ToString()
             ' A stored comma decimal is shown with a dot, e.g. "12,5" becomes "12.5".
             Me.vMD_VALOR_INF.Text = varcmd2.Item("MD_VALOR").ToString().Replace(",", ".")
             ' Only the exact texts "OK" and "Não OK" check a button. Any other status leaves both
@@ -113,7 +113,7 @@ Public Class frmOS_MD
             ' saving.
             acao = "V"
         Else
-            MsgBox("MEDIÇÃO INEXISTENTE", 16)
+            MsgBox("MEDIÇÃO INEXISTENTE", MsgBoxStyle.Critical)
         End If
         varcmd2.Close()
 

@@ -178,8 +178,7 @@ Public Class frmOS_MT
         Dim vID As Integer = dgApontamentos.Item(dgApontamentos.CurrentRowIndex, 5)
         Dim vResposta As Integer
         vResposta = MsgBox("Deseja realmente excluir?", MsgBoxStyle.YesNo, "Atenção!")
-        ' 6 is the Yes answer.
-        If vResposta = 6 Then
+        If vResposta = MsgBoxResult.Yes Then
             cls.Exclui_Materiais(vID)
             atualiza_tela()
             btnALTERAR_MT.Enabled = False

@@ -58,7 +58,7 @@ Partial Public Class frmOS_T
                 ' stored value.
                 dgTarefas(I, 3) = X
             Catch ex As Exception
-                MsgBox(ex.Message, 16, "Erro")
+                MsgBox(ex.Message, MsgBoxStyle.Critical, "Erro")
                 Exit Sub
             End Try
         End If

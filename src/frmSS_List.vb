@@ -37,8 +37,7 @@ Public Class frmSS_List
     End Sub
 
     Private Sub btn_EXCLUIR_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        ' 36 is Yes/No buttons (4) plus the question icon (32).
-        If MsgBox("Deseja excluir essa SS?", 36, "Atenção!") = MsgBoxResult.Yes Then
+        If MsgBox("Deseja excluir essa SS?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Atenção!") = MsgBoxResult.Yes Then
             Dim vSQL As String
             vSQL = "DELETE FROM SMISS WHERE SS_CODIGO=@SS_CODIGO"
             Dim vCMD As New SqlCeCommand(vSQL, cls.vCN)
@@ -49,7 +48,7 @@ Public Class frmSS_List
                 vCMD.ExecuteNonQuery()
                 MONTA_GRID()
             Catch exp As SqlCeException
-                MsgBox(exp.Message, 16, "Erro")
+                MsgBox(exp.Message, MsgBoxStyle.Critical, "Erro")
             End Try
         End If
     End Sub

@@ -136,7 +136,7 @@ Public Class frmSS_Nova
         ' The deadline is compared with the current date and time, so a deadline equal to or
         ' earlier than this moment is rejected.
         If vSS_PRAZO.Value <= Now Then
-            sMsg += "- PRAZO DEVE SER MAIOR QUE HOJE" & Chr(13) & Chr(10)
+            sMsg += "- PRAZO DEVE SER MAIOR QUE HOJE" & vbCrLf
             Verifica_Dados = False
         End If
 

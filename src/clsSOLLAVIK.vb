@@ -1153,9 +1153,9 @@ Public Class clsSOLLAVIK
         Dim sSem As String = Right(Space(4) & Trim(sSemana), 4)
         Return Mid(sSem, 1, 2) & "/" & Mid(sSem, 3, 2)
     End Function
-    Public Function mascara_hora(ByVal sSemana As String) As Object
-        Dim sSem As String = Right("0000" & Trim(sSemana), 4)
-        Return Mid(sSem, 1, 2) & ":" & Mid(sSem, 3, 2)
+    Public Function mascara_hora(ByVal sHora As String) As Object
+        Dim sHHMM As String = Right("0000" & Trim(sHora), 4)
+        Return Mid(sHHMM, 1, 2) & ":" & Mid(sHHMM, 3, 2)
     End Function
 
     Public Function f_decod(ByVal sOrigem As String, ByVal sValor As String, ByVal sTabela As String, ByVal sCampo As String) As Object
@@ -1319,11 +1319,11 @@ Public Class clsSOLLAVIK
 
     'Form modal para o netcf
     Public Sub loadForm(ByVal frm As Form, ByVal myForm As Form)
-        Dim temp As Object = myForm.Text
+        Dim sTitulo As String = myForm.Text
         myForm.Text = String.Empty
         frm.ShowDialog()
         frm.Dispose()
-        myForm.Text = temp
+        myForm.Text = sTitulo
     End Sub
 
 End Class

@@ -85,21 +85,21 @@ Partial Public Class frmFI_Dados
             ' The style only applies when its MappingName equals the bound table's name.
             tsADD.MappingName = tblADD.TableName
 
-            Dim tcsDESC As DataGridTextBoxColumn = New DataGridTextBoxColumn()
+            Dim tcsCAMPO As DataGridTextBoxColumn = New DataGridTextBoxColumn()
 
-            tcsDESC.MappingName = tblADD.Columns(0).ColumnName
-            tcsDESC.Width = 100
-            tcsDESC.HeaderText = tblADD.Columns(0).Caption
+            tcsCAMPO.MappingName = tblADD.Columns(0).ColumnName
+            tcsCAMPO.Width = 100
+            tcsCAMPO.HeaderText = tblADD.Columns(0).Caption
 
-            tsADD.GridColumnStyles.Add(tcsDESC)
+            tsADD.GridColumnStyles.Add(tcsCAMPO)
 
-            Dim tcsNIVEL As DataGridTextBoxColumn = New DataGridTextBoxColumn()
+            Dim tcsVALOR As DataGridTextBoxColumn = New DataGridTextBoxColumn()
 
-            tcsNIVEL.MappingName = tblADD.Columns(1).ColumnName
-            tcsNIVEL.Width = 150
-            tcsNIVEL.HeaderText = tblADD.Columns(1).Caption
+            tcsVALOR.MappingName = tblADD.Columns(1).ColumnName
+            tcsVALOR.Width = 150
+            tcsVALOR.HeaderText = tblADD.Columns(1).Caption
 
-            tsADD.GridColumnStyles.Add(tcsNIVEL)
+            tsADD.GridColumnStyles.Add(tcsVALOR)
 
             dgAdicionais.TableStyles.Clear()
             dgAdicionais.TableStyles.Add(tsADD)

@@ -93,7 +93,7 @@ Partial Public Class frmFI_Providencias
     ''' Saves the four list values and the done flag for this ID. The form closes whether or not the
     ''' update succeeds.
     ''' </summary>
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
+    Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
         Dim Query As New SqlCeCommand
         Dim vSQL As String
 

@@ -23,16 +23,16 @@ Public Class frmFI_Valores
     Private Sub Carrega_Dados()
         Dim dsAux1 As New DataSet
         Dim dsData As New DataSet
-        Dim drAux1 As DataRow
-        Dim S As String
+        Dim drSituac As DataRow
+        Dim vSQL As String
 
-        S = "SELECT RI.ID,RI.LOC_CODIGO,VI.VI_CODIGO,VI.VI_TITULO,MI.MI_TITULO,RI.VI_VALOR,RI.VI_MEDIDA,RI.VI_SITUAC "
-        S = S & "FROM SMIRI1P RI "
-        S = S & "INNER JOIN SMIVI VI ON VI.VI_CODIGO=RI.VI_CODIGO "
-        S = S & "INNER JOIN SMIMI MI ON MI.MI_CODIGO=RI.MI_CODIGO "
-        S = S & "WHERE RI.FI_CODIGO=@FI_CODIGO "
+        vSQL = "SELECT RI.ID,RI.LOC_CODIGO,VI.VI_CODIGO,VI.VI_TITULO,MI.MI_TITULO,RI.VI_VALOR,RI.VI_MEDIDA,RI.VI_SITUAC "
+        vSQL = vSQL & "FROM SMIRI1P RI "
+        vSQL = vSQL & "INNER JOIN SMIVI VI ON VI.VI_CODIGO=RI.VI_CODIGO "
+        vSQL = vSQL & "INNER JOIN SMIMI MI ON MI.MI_CODIGO=RI.MI_CODIGO "
+        vSQL = vSQL & "WHERE RI.FI_CODIGO=@FI_CODIGO "
 
-        cls.vCmd.CommandText = S
+        cls.vCmd.CommandText = vSQL
         cls.vCmd.Parameters.Clear()
         cls.vCmd.Parameters.Add(New SqlCeParameter("@FI_CODIGO", FI_CODIGO & ""))
 
@@ -43,31 +43,31 @@ Public Class frmFI_Valores
         daFI.Fill(dsFI)
         cls.vCmd.Parameters.Clear()
 
-        Dim myTable1 As DataTable
-        myTable1 = New DataTable
+        Dim tbSituac As DataTable
+        tbSituac = New DataTable
 
-        myTable1.Columns.Add("display")
-        myTable1.Columns.Add("value")
+        tbSituac.Columns.Add("display")
+        tbSituac.Columns.Add("value")
 
-        drAux1 = myTable1.NewRow
-        drAux1.Item("display") = "N - Normal"
-        drAux1.Item("value") = "N"
-        myTable1.Rows.Add(drAux1)
+        drSituac = tbSituac.NewRow
+        drSituac.Item("display") = "N - Normal"
+        drSituac.Item("value") = "N"
+        tbSituac.Rows.Add(drSituac)
 
-        drAux1 = myTable1.NewRow
-        drAux1.Item("display") = "A - Atenção"
-        drAux1.Item("value") = "A"
-        myTable1.Rows.Add(drAux1)
+        drSituac = tbSituac.NewRow
+        drSituac.Item("display") = "A - Atenção"
+        drSituac.Item("value") = "A"
+        tbSituac.Rows.Add(drSituac)
 
-        drAux1 = myTable1.NewRow
-        drAux1.Item("display") = "C - Crítico"
-        drAux1.Item("value") = "C"
-        myTable1.Rows.Add(drAux1)
+        drSituac = tbSituac.NewRow
+        drSituac.Item("display") = "C - Crítico"
+        drSituac.Item("value") = "C"
+        tbSituac.Rows.Add(drSituac)
 
         vVI_SITUAC.ValueMember = "value"
 
         vVI_SITUAC.DisplayMember = "display"
-        vVI_SITUAC.DataSource = (myTable1)
+        vVI_SITUAC.DataSource = (tbSituac)
 
         CurrentRow = nRow
         Monta_Form()
@@ -117,14 +117,14 @@ Public Class frmFI_Valores
 
     Private Sub btnOK_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
 
-        Dim S As String
+        Dim vSQL As String
 
         cls.vCmd.Parameters.Clear()
         ' A blank value stores NULL, and @VI_VALOR is then added only when the placeholder is in
         ' the text, so the two stay matched.
-        S = "UPDATE SMIRI1P SET VI_VALOR=" & IIf(Trim(vVI_VALOR.Text) <> "", "@VI_VALOR", "NULL") & ",VI_SITUAC=@VI_SITUAC "
-        S = S & "WHERE ID=" & ID
-        cls.vCmd.CommandText = S
+        vSQL = "UPDATE SMIRI1P SET VI_VALOR=" & IIf(Trim(vVI_VALOR.Text) <> "", "@VI_VALOR", "NULL") & ",VI_SITUAC=@VI_SITUAC "
+        vSQL = vSQL & "WHERE ID=" & ID
+        cls.vCmd.CommandText = vSQL
         ' Val reads only "." as a decimal point and stops at the first other character, so "12,5"
         ' would save 12; after the swap it saves 12.5.
         If Trim(vVI_VALOR.Text) <> "" Then cls.vCmd.Parameters.Add(New SqlCeParameter("@VI_VALOR", Val(Replace(vVI_VALOR.Text, ",", "."))))

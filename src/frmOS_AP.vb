@@ -85,18 +85,18 @@ Partial Public Class frmOS_AP
 
     Private Sub dgApontamentos_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles dgApontamentos.Click
         Dim vSql As String = "select * from smiosap where id=@id"
-        Dim str As SqlCeDataReader
+        Dim vReader As SqlCeDataReader
         cls.vCmd.CommandText = vSql
         cls.vCmd.Parameters.Clear()
         ' Column 5 of the grid row holds the entry id used to look the record up.
         cls.vCmd.Parameters.Add(New SqlCeParameter("@id", dgApontamentos.Item(dgApontamentos.CurrentRowIndex, 5)))
-        str = cls.vCmd.ExecuteReader
-        If str.Read Then
-            vFN_CODIGO.SelectedValue = str.Item("FN_CODIGO")
-            vTA_CODIGO.SelectedValue = str.Item("TA_CODIGO")
-            vOS_DATA.Value = str.Item("OS_DATA")
-            vOS_AP_INI.Value = cls.formato_hora(str.Item("OS_AP_INI").ToString)
-            vOS_AP_FIM.Value = cls.formato_hora(str.Item("OS_AP_FIM").ToString)
+        vReader = cls.vCmd.ExecuteReader
+        If vReader.Read Then
+            vFN_CODIGO.SelectedValue = vReader.Item("FN_CODIGO")
+            vTA_CODIGO.SelectedValue = vReader.Item("TA_CODIGO")
+            vOS_DATA.Value = vReader.Item("OS_DATA")
+            vOS_AP_INI.Value = cls.formato_hora(vReader.Item("OS_AP_INI").ToString)
+            vOS_AP_FIM.Value = cls.formato_hora(vReader.Item("OS_AP_FIM").ToString)
             ' Change and delete are enabled only after an entry is loaded, and each later action
             ' disables them again, so they always act on the loaded row.
             btnALTERAR_AP.Enabled = True
@@ -106,7 +106,7 @@ Partial Public Class frmOS_AP
             btnALTERAR_AP.Enabled = False
             btnEXCLUIR_AP.Enabled = False
         End If
-        str.Close()
+        vReader.Close()
         ' cls.vCmd is shared, so its parameters are cleared after use to keep them out of the next
         ' command.
         cls.vCmd.Parameters.Clear()
@@ -134,7 +134,7 @@ Partial Public Class frmOS_AP
 
     Private Sub btnALTERAR_AP_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnALTERAR_AP.Click
         ' The id is read from the current grid row before the fields are checked.
-        Dim check_table As Integer = dgApontamentos.Item(dgApontamentos.CurrentRowIndex, 5)
+        Dim vID As Integer = dgApontamentos.Item(dgApontamentos.CurrentRowIndex, 5)
         sOS_AP_INI = Format(vOS_AP_INI.Value, "HH,mm")
         sOS_AP_FIM = Format(vOS_AP_FIM.Value, "HH,mm")
         verifica_dados()
@@ -149,7 +149,7 @@ Partial Public Class frmOS_AP
                                     vTA_CODIGO.SelectedValue, _
                                     CDec(sOS_AP_INI), _
                                     CDec(sOS_AP_FIM), _
-                                    check_table)
+                                    vID)
             atualiza_tela()
             btnALTERAR_AP.Enabled = False
             btnEXCLUIR_AP.Enabled = False
@@ -158,10 +158,10 @@ Partial Public Class frmOS_AP
     End Sub
 
     Private Sub btnEXCLUIR_AP_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnEXCLUIR_AP.Click
-        Dim check_table As String = dgApontamentos.Item(dgApontamentos.CurrentRowIndex, 5)
+        Dim vID As String = dgApontamentos.Item(dgApontamentos.CurrentRowIndex, 5)
         ' Nothing is deleted unless Yes is chosen.
         If MsgBox("Deseja realmente excluir?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Atenção!") = MsgBoxResult.Yes Then
-            cls.Exclui_Apontamentos(check_table)
+            cls.Exclui_Apontamentos(vID)
             atualiza_tela()
             btnALTERAR_AP.Enabled = False
             btnEXCLUIR_AP.Enabled = False

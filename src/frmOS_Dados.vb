@@ -19,13 +19,13 @@ Public Class frmOS_Dados
 
     End Sub
     Private Sub Carrega_Dados()
-        Dim vCmd As String
+        Dim vSQL As String
 
-        vCmd = "SELECT * FROM SMIOS"
+        vSQL = "SELECT * FROM SMIOS"
 
         ' cls.vCmd is a shared command, so its text is replaced here; this query takes no
         ' parameters and relies on CarregaAdicionais clearing them after use.
-        cls.vCmd.CommandText = vCmd
+        cls.vCmd.CommandText = vSQL
         daOS = New SqlServerCe.SqlCeDataAdapter(cls.vCmd)
         ' Fill appends to the existing table, so without the Clear a reload would duplicate every
         ' order.
@@ -86,7 +86,7 @@ Public Class frmOS_Dados
         vLOC_CODIGO.Text = cls.f_decod("LOC_CODIGO", drOS("LOC_CODIGO").ToString, "SMICL_COMPLETO", "LOC_TITULO")
 
         ' equipamento
-        Dim vHERA As String
+        Dim vFICHA As String
         Dim tbEquip As DataTable
         Dim tsEquip As DataGridTableStyle
         Dim tcEquipS As Array
@@ -94,7 +94,7 @@ Public Class frmOS_Dados
         Dim vH As String
         Dim tcEquip As DataGridTextBoxColumn
 
-        vHERA = cls.f_decod("SRC_CODIGO", drOS("SRC_CODIGO").ToString, "SMIEQP", "SRC_FICHA")
+        vFICHA = cls.f_decod("SRC_CODIGO", drOS("SRC_CODIGO").ToString, "SMIEQP", "SRC_FICHA")
         tbEquip = New DataTable("equipamento")
         With tbEquip
             .Columns.Add(New DataColumn())
@@ -117,11 +117,11 @@ Public Class frmOS_Dados
         tcEquip.Width = 150
         tsEquip.GridColumnStyles.Add(tcEquip)
 
-        If vHERA IsNot Nothing Then
+        If vFICHA IsNot Nothing Then
             ' Each line of the equipment sheet becomes one row, split at its first colon, e.g.
             ' "Marca:XYZ" gives "Marca" and "XYZ". Splitting on line feed only leaves any carriage
             ' return at the end of the value.
-            tcEquipS = vHERA.Split(New [Char]() {Chr(10)})
+            tcEquipS = vFICHA.Split(New [Char]() {Chr(10)})
 
             For Each vH In tcEquipS
                 ' Blank lines are skipped; a line with no colon goes whole into the value.
@@ -289,11 +289,11 @@ Public Class frmOS_Dados
         Dim i As Int32
         Dim tsAdd As DataGridTableStyle
         Dim tcAdd As DataGridTextBoxColumn
-        Dim vCmd As String
+        Dim vSQL As String
 
-        vCmd = "SELECT * FROM SMIOSXX WHERE OS_CODIGO = @OS_CODIGO"
+        vSQL = "SELECT * FROM SMIOSXX WHERE OS_CODIGO = @OS_CODIGO"
 
-        cls.vCmd.CommandText = vCmd
+        cls.vCmd.CommandText = vSQL
         ' Clearing before and after keeps @OS_CODIGO from piling up on, or leaking into, later
         ' uses of the shared command.
         cls.vCmd.Parameters.Clear()

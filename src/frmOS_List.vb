@@ -116,99 +116,99 @@ Public Class frmOS_List
       cQRY += "WHERE " & sWhere
 
     End If
-    Dim cmdTmp1 As New SqlCeCommand(cQRY, cls.vCN)
+    Dim cmdOS As New SqlCeCommand(cQRY, cls.vCN)
 
-    ' rTMP1 stays open while the per-order queries run. Each inner reader is closed and its
+    ' rOS stays open while the per-order queries run. Each inner reader is closed and its
     ' command disposed before the next one is opened.
-    Dim rTMP1 As SqlCeDataReader = cmdTmp1.ExecuteReader
-    While rTMP1.Read()
+    Dim rOS As SqlCeDataReader = cmdOS.ExecuteReader
+    While rOS.Read()
 
       Dim nrow As DataRow
       nrow = vTable.NewRow
-      nrow("OS_CODIGO") = rTMP1("OS_CODIGO")
-      nrow("OS_TITULO") = rTMP1("OS_TITULO")
-      nrow("OS_STATU_N") = rTMP1("OS_STATU_N")
+      nrow("OS_CODIGO") = rOS("OS_CODIGO")
+      nrow("OS_TITULO") = rOS("OS_TITULO")
+      nrow("OS_STATU_N") = rOS("OS_STATU_N")
 
       'VEMOS AS TAREFAS EXECUTADAS
       cQRY = "SELECT TR_OK FROM SMIOST WHERE OS_CODIGO=@OS_CODIGO"
-      Dim cmdTmp3 As New SqlCeCommand(cQRY, cls.vCN)
-      cmdTmp3.Parameters.Add(New SqlCeParameter("@OS_CODIGO", rTMP1("OS_CODIGO")))
-      Dim rTMP3 As SqlCeDataReader = cmdTmp3.ExecuteReader()
+      Dim cmdItem As New SqlCeCommand(cQRY, cls.vCN)
+      cmdItem.Parameters.Add(New SqlCeParameter("@OS_CODIGO", rOS("OS_CODIGO")))
+      Dim rItem As SqlCeDataReader = cmdItem.ExecuteReader()
       ' N is an Object, so the += below is late-bound. Each count starts from 0 per order.
       Dim N As Object = 0
-      While rTMP3.Read()
+      While rItem.Read()
         ' A task counts as pending only when TR_OK is neither "S" nor "N".
-        If rTMP3("TR_OK").ToString <> "S" And rTMP3("TR_OK").ToString <> "N" Then
+        If rItem("TR_OK").ToString <> "S" And rItem("TR_OK").ToString <> "N" Then
           N += 1
         End If
       End While
-      rTMP3.Close
-      cmdTmp3.Dispose()
+      rItem.Close
+      cmdItem.Dispose()
       nrow("TAR") = N
       'VEMOS AS MEDIÇÕES
       cQRY = "SELECT MD_STATUS FROM SMIOSMD WHERE OS_CODIGO=@OS_CODIGO"
-      cmdTmp3 = New SqlCeCommand(cQRY, cls.vCN)
-      cmdTmp3.Parameters.Add(New SqlCeParameter("@OS_CODIGO", rTMP1("OS_CODIGO")))
-      rTMP3 = cmdTmp3.ExecuteReader()
+      cmdItem = New SqlCeCommand(cQRY, cls.vCN)
+      cmdItem.Parameters.Add(New SqlCeParameter("@OS_CODIGO", rOS("OS_CODIGO")))
+      rItem = cmdItem.ExecuteReader()
       N = 0
-      While rTMP3.Read()
+      While rItem.Read()
         ' A null or empty MD_STATUS both become "" here, so both count as pending.
-        If rTMP3("MD_STATUS").ToString = "" Then
+        If rItem("MD_STATUS").ToString = "" Then
           N += 1
         End If
       End While
-      rTMP3.Close
-      cmdTmp3.Dispose()
+      rItem.Close
+      cmdItem.Dispose()
       nrow("MED") = N
       'VEMOS SE TEM MATERIAIS
       cQRY = "SELECT OS_MT_Q_R FROM SMIOS2 WHERE OS_CODIGO=@OS_CODIGO"
-      cmdTmp3 = New SqlCeCommand(cQRY, cls.vCN)
-      cmdTmp3.Parameters.Add(New SqlCeParameter("@OS_CODIGO", rTMP1("OS_CODIGO")))
-      rTMP3 = cmdTmp3.ExecuteReader()
+      cmdItem = New SqlCeCommand(cQRY, cls.vCN)
+      cmdItem.Parameters.Add(New SqlCeParameter("@OS_CODIGO", rOS("OS_CODIGO")))
+      rItem = cmdItem.ExecuteReader()
       N = 0
-      While rTMP3.Read()
+      While rItem.Read()
         ' This matches only the exact text "0,0000", with a comma separator and four decimals.
-        If Trim(rTMP3("OS_MT_Q_R").ToString) = "0,0000" Then
+        If Trim(rItem("OS_MT_Q_R").ToString) = "0,0000" Then
           N += 1
         End If
       End While
-      rTMP3.Close
-      cmdTmp3.Dispose()
+      rItem.Close
+      cmdItem.Dispose()
       nrow("MAT") = N
       'VEMOS SE TEM FERRAMENTAS
       cQRY = "SELECT OS_FR_Q_R FROM SMIOS3 WHERE OS_CODIGO=@OS_CODIGO"
-      cmdTmp3 = New SqlCeCommand(cQRY, cls.vCN)
-      cmdTmp3.Parameters.Add(New SqlCeParameter("@OS_CODIGO", rTMP1("OS_CODIGO")))
-      rTMP3 = cmdTmp3.ExecuteReader()
+      cmdItem = New SqlCeCommand(cQRY, cls.vCN)
+      cmdItem.Parameters.Add(New SqlCeParameter("@OS_CODIGO", rOS("OS_CODIGO")))
+      rItem = cmdItem.ExecuteReader()
       N = 0
-      While rTMP3.Read()
+      While rItem.Read()
         ' This matches only the exact text "0" after trimming.
-        If Trim(rTMP3("OS_FR_Q_R").ToString) = "0" Then
+        If Trim(rItem("OS_FR_Q_R").ToString) = "0" Then
           N += 1
         End If
       End While
-      rTMP3.Close()
-      cmdTmp3.Dispose()
+      rItem.Close()
+      cmdItem.Dispose()
       nrow("FER") = N
       'VEMOS SE TEM APROPROAÇÕES DE HORAS
       Dim Apontamento As Boolean
       cQRY = "SELECT COUNT(*) QTDE FROM SMIOSAP WHERE OS_CODIGO=@OS_CODIGO"
-      cmdTmp3 = New SqlCeCommand(cQRY, cls.vCN)
-      cmdTmp3.Parameters.Add(New SqlCeParameter("@OS_CODIGO", rTMP1("OS_CODIGO")))
-      rTMP3 = cmdTmp3.ExecuteReader()
+      cmdItem = New SqlCeCommand(cQRY, cls.vCN)
+      cmdItem.Parameters.Add(New SqlCeParameter("@OS_CODIGO", rOS("OS_CODIGO")))
+      rItem = cmdItem.ExecuteReader()
       ' COUNT(*) always returns one row, even for zero matches, so one Read is enough.
-      rTMP3.Read()
-      Apontamento = CInt(rTMP3("QTDE").ToString) > 0
-      rTMP3.Close()
-      cmdTmp3.Dispose()
+      rItem.Read()
+      Apontamento = CInt(rItem("QTDE").ToString) > 0
+      rItem.Close()
+      cmdItem.Dispose()
       ' "0" means hours were logged and "1" means none, so the column reads like the other pending
       ' counts.
       nrow("APR") = IIf(Apontamento, "0", "1")
       vTable.Rows.Add(nrow)
 
     End While
-    rTMP1.Close()
-    cmdTmp1.Dispose()
+    rOS.Close()
+    cmdOS.Dispose()
 
     dgLista_OS.TableStyles.Clear()
     dgLista_OS.TableStyles.Add(vTStyle)

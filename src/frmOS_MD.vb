@@ -41,18 +41,18 @@ Public Class frmOS_MD
             Exit Sub
 
         End If
-        Dim a As New clsDataView(dgMedicoes)
-        a.Sql(varsql)
+        Dim vDV As New clsDataView(dgMedicoes)
+        vDV.Sql(varsql)
         ' Headers follow the order of the selected columns.
-        a.AddColumn("Ponto (Variável e Método)", 240)
-        a.AddColumn("Ref.", 100)
-        a.AddColumn("Valor", 50)
-        a.AddColumn("Situação", 50)
-        a.AddColumn("Providência", 100)
+        vDV.AddColumn("Ponto (Variável e Método)", 240)
+        vDV.AddColumn("Ref.", 100)
+        vDV.AddColumn("Valor", 50)
+        vDV.AddColumn("Situação", 50)
+        vDV.AddColumn("Providência", 100)
         ' A width of 0 hides the ID but keeps it at index 5 for reading the current row's key.
-        a.AddColumn("ID", 0)
+        vDV.AddColumn("ID", 0)
 
-        a.Bind()
+        vDV.Bind()
         dgMedicoes.Enabled = dgMedicoes.DataSource.Rows.Count > 0
 
     End Sub
@@ -83,7 +83,7 @@ Public Class frmOS_MD
     Private acao As String
     'Carrega os dados da medição selecionada para edição
     Private Sub Lanca_Medicoes()
-        Dim varcmd2 As System.Data.SqlServerCe.SqlCeDataReader
+        Dim vReader As System.Data.SqlServerCe.SqlCeDataReader
         Dim sql As String
 
         'Deshabilita a seleção da OS
@@ -98,24 +98,24 @@ Public Class frmOS_MD
         sql = sql & "where MD.ID = " & Me.dgMedicoes.Item(Me.dgMedicoes.CurrentRowIndex, 5)
         cls.vCmd.CommandText = sql
 
-        varcmd2 = cls.vCmd.ExecuteReader
-        If varcmd2.Read Then
-            Me.vMD_PONTO_INF.Text = varcmd2.Item("MD_PONTO").ToString() & vbCrLf & varcmd2.Item("VI_TITULO").ToString() & vbCrLf & varcmd2.Item("MI_TITULO").ToString()
+        vReader = cls.vCmd.ExecuteReader
+        If vReader.Read Then
+            Me.vMD_PONTO_INF.Text = vReader.Item("MD_PONTO").ToString() & vbCrLf & vReader.Item("VI_TITULO").ToString() & vbCrLf & vReader.Item("MI_TITULO").ToString()
             ' A stored comma decimal is shown with a dot, e.g. "12,5" becomes "12.5".
-            Me.vMD_VALOR_INF.Text = varcmd2.Item("MD_VALOR").ToString().Replace(",", ".")
+            Me.vMD_VALOR_INF.Text = vReader.Item("MD_VALOR").ToString().Replace(",", ".")
             ' Only the exact texts "OK" and "Não OK" check a button. Any other status leaves both
             ' unchecked, and Ok then saves "".
-            Me.vMD_STATUS_INF_OK.Checked = IIf(varcmd2.Item("MD_STATUS").ToString() = "OK", True, False)
-            Me.vMD_STATUS_INF_NOK.Checked = IIf(varcmd2.Item("MD_STATUS").ToString() = "Não OK", True, False)
-            Me.vMD_REFER_INF.Text = varcmd2.Item("MD_REFER").ToString()
-            Me.vMD_PROVIDENCIA_INF.Text = varcmd2.Item("MD_PROVIDENCIA").ToString()
+            Me.vMD_STATUS_INF_OK.Checked = IIf(vReader.Item("MD_STATUS").ToString() = "OK", True, False)
+            Me.vMD_STATUS_INF_NOK.Checked = IIf(vReader.Item("MD_STATUS").ToString() = "Não OK", True, False)
+            Me.vMD_REFER_INF.Text = vReader.Item("MD_REFER").ToString()
+            Me.vMD_PROVIDENCIA_INF.Text = vReader.Item("MD_PROVIDENCIA").ToString()
             ' acao is set only here, so when no row is found, Ok returns to the grid without
             ' saving.
             acao = "V"
         Else
             MsgBox("MEDIÇÃO INEXISTENTE", MsgBoxStyle.Critical)
         End If
-        varcmd2.Close()
+        vReader.Close()
 
         dgMedicoes.Hide()
         pnInformar.Show()
@@ -138,9 +138,9 @@ Public Class frmOS_MD
     End Sub
 
     Private Sub btn_SS_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_SS.Click
-        Dim a As New frmSS_Nova
-        a.OS_CODIGO = OS_CODIGO
-        cls.loadForm(a, Me)
+        Dim vSS As New frmSS_Nova
+        vSS.OS_CODIGO = OS_CODIGO
+        cls.loadForm(vSS, Me)
 
     End Sub
 

@@ -99,14 +99,14 @@ Public Class frmOS_MT
 
     Private Sub dgApontamentos_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles dgApontamentos.Click
         Dim vRs As System.Data.SqlServerCe.SqlCeDataReader
-        Dim vCmd As String
+        Dim vSQL As String
         If dgApontamentos.CurrentRowIndex <= -1 Then
             Exit Sub
         End If
         ' Column 5 is the hidden ID column from MONTA_GRID. CInt keeps the value numeric before it
         ' is joined into the SQL text.
-        vCmd = "SELECT OS_CODIGO,MT_CODIGO,OS_MT_DT_R,OS_MT_Q_R,OS_MT_REQ FROM SMIOS2P WHERE ID=" & CInt(dgApontamentos.Item(dgApontamentos.CurrentRowIndex, 5)).ToString
-        cls.vCmd.CommandText = vCmd
+        vSQL = "SELECT OS_CODIGO,MT_CODIGO,OS_MT_DT_R,OS_MT_Q_R,OS_MT_REQ FROM SMIOS2P WHERE ID=" & CInt(dgApontamentos.Item(dgApontamentos.CurrentRowIndex, 5)).ToString
+        cls.vCmd.CommandText = vSQL
         vRs = cls.vCmd.ExecuteReader
         If vRs.Read Then
             vOS_CODIGO.SelectedValue = Trim(vRs("OS_CODIGO"))

@@ -1,6 +1,6 @@
 Public Class frmOS_MT1
 
-    Private Sub frmOS_FR_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmOS_MT1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Call monta_grid()
 
         vOS_CODIGO.Text = OS_CODIGO

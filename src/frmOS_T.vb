@@ -9,15 +9,15 @@ Partial Public Class frmOS_T
     End Sub
 
     Sub MONTA_GRID()
-        Dim DATAVIEW01 As clsDataView
-        DATAVIEW01 = New clsDataView(dgTarefas)
-        DATAVIEW01.Sql("SELECT TR_NUM,TR_TITULO,TR_DURACAO,TR_OK FROM SMIOST WHERE OS_CODIGO=@OS_CODIGO")
-        DATAVIEW01.AddParameter("@OS_CODIGO", OS_CODIGO)
-        DATAVIEW01.AddColumn("Núm.", 40)
-        DATAVIEW01.AddColumn("Título", 100)
-        DATAVIEW01.AddColumn("Dur.", 30)
-        DATAVIEW01.AddColumn("OK", 20)
-        DATAVIEW01.Bind()
+        Dim vDV As clsDataView
+        vDV = New clsDataView(dgTarefas)
+        vDV.Sql("SELECT TR_NUM,TR_TITULO,TR_DURACAO,TR_OK FROM SMIOST WHERE OS_CODIGO=@OS_CODIGO")
+        vDV.AddParameter("@OS_CODIGO", OS_CODIGO)
+        vDV.AddColumn("Núm.", 40)
+        vDV.AddColumn("Título", 100)
+        vDV.AddColumn("Dur.", 30)
+        vDV.AddColumn("OK", 20)
+        vDV.Bind()
     End Sub
 
     Private Sub dgTarefas_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles dgTarefas.DoubleClick
@@ -31,32 +31,32 @@ Partial Public Class frmOS_T
         If dgTarefas.CurrentCell.ColumnNumber = 3 Then
             Dim I As Integer
             I = dgTarefas.CurrentRowIndex
-            Dim TR_STATUS As String
-            Dim C As String
-            Dim X As String
-            C = CStr(dgTarefas(I, 0))
+            Dim vSQL As String
+            Dim vTR_NUM As String
+            Dim vTR_OK As String
+            vTR_NUM = CStr(dgTarefas(I, 0))
             ' Cycles the status S -> N -> blank -> S; any value other than S or N becomes S.
             If dgTarefas(I, 3) = "S" Then
-                X = "N"
+                vTR_OK = "N"
             Else
                 If dgTarefas(I, 3) = "N" Then
-                    X = " "
+                    vTR_OK = " "
                 Else
-                    X = "S"
+                    vTR_OK = "S"
                 End If
             End If
-            TR_STATUS = "UPDATE SMIOST SET TR_OK=@TR_OK WHERE OS_CODIGO=@OS_CODIGO AND TR_NUM=@TR_NUM"
-            cls.vCmd.CommandText = TR_STATUS
+            vSQL = "UPDATE SMIOST SET TR_OK=@TR_OK WHERE OS_CODIGO=@OS_CODIGO AND TR_NUM=@TR_NUM"
+            cls.vCmd.CommandText = vSQL
             ' The command object is shared, so earlier parameters are cleared before adding these.
             cls.vCmd.Parameters.Clear()
-            cls.vCmd.Parameters.Add(New SqlCeParameter("@TR_OK", X))
+            cls.vCmd.Parameters.Add(New SqlCeParameter("@TR_OK", vTR_OK))
             cls.vCmd.Parameters.Add(New SqlCeParameter("@OS_CODIGO", OS_CODIGO))
-            cls.vCmd.Parameters.Add(New SqlCeParameter("@TR_NUM", C))
+            cls.vCmd.Parameters.Add(New SqlCeParameter("@TR_NUM", vTR_NUM))
             Try
                 cls.vCmd.ExecuteNonQuery()
                 ' The grid cell changes only after the update succeeds, so on error it keeps the
                 ' stored value.
-                dgTarefas(I, 3) = X
+                dgTarefas(I, 3) = vTR_OK
             Catch ex As Exception
                 MsgBox(ex.Message, MsgBoxStyle.Critical, "Erro")
                 Exit Sub

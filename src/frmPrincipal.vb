@@ -40,8 +40,8 @@ Public Class frmPrincipal
     End Sub
 
     Private Sub btn_SS_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_SS.Click
-        Dim _frm As New frmSS_List
-        cls.loadForm(_frm, Me)
+        Dim frm As New frmSS_List
+        cls.loadForm(frm, Me)
     End Sub
 
     Private Sub MenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem1.Click
@@ -49,7 +49,7 @@ Public Class frmPrincipal
     End Sub
 
     Private Sub btn_FI_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_FI.Click
-        Dim _frm As New frmFI_List
-        cls.loadForm(_frm, Me)
+        Dim frm As New frmFI_List
+        cls.loadForm(frm, Me)
     End Sub
 End Class

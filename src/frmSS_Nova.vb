@@ -151,7 +151,7 @@ Public Class frmSS_Nova
         Dim sql As String
         Dim cmd As SqlCeCommand
         Dim dr As SqlCeDataReader
-        Dim sOS_CODIGO As String
+        Dim sSS_CODIGO As String
 
         If Verifica_Dados() = True Then
 
@@ -177,19 +177,19 @@ Public Class frmSS_Nova
                         nMax = nNum
                     End If
                 End While
-                sOS_CODIGO = "SS_" & (nMax + 1).ToString
+                sSS_CODIGO = "SS_" & (nMax + 1).ToString
                 dr.Close()
             Catch ex As SqlCeException
                 MsgBox(ex.Message, MsgBoxStyle.Critical, "Erro")
                 ' An empty code makes the check below skip the insert, so nothing is saved after a
                 ' read error.
-                sOS_CODIGO = ""
+                sSS_CODIGO = ""
             End Try
 
-            If Trim(sOS_CODIGO) <> "" Then
+            If Trim(sSS_CODIGO) <> "" Then
                 sql = "INSERT INTO SMISS (SS_CODIGO,LOC_CODIGO,SS_TEXTO,CI_CODIGO,EF_CODIGO,TS_CODIGO,MM_CODIGO,CC_CODIGO,EO_CODIGO,SS_CONFIAB,SS_PRAZO,SS_COMENT,SS_STATUS,SRC_CODIGO,ADIC_DATA,ADIC_OPER) VALUES (@ss_codigo,@loc_codigo,@ss_texto,@ci_codigo,@ef_codigo,@ts_codigo,@mm_codigo,@cc_codigo,@eo_codigo,@ss_confiab,@ss_prazo,@ss_coment,@ss_status,@src_codigo,@adic_data,@adic_oper)"
                 cmd = New SqlCeCommand(sql, cls.vCN)
-                cmd.Parameters.Add(New SqlCeParameter("@ss_codigo", sOS_CODIGO))
+                cmd.Parameters.Add(New SqlCeParameter("@ss_codigo", sSS_CODIGO))
                 cmd.Parameters.Add(New SqlCeParameter("@loc_codigo", vLOC_CODIGO.SelectedValue))
                 cmd.Parameters.Add(New SqlCeParameter("@ss_texto", vSS_TEXTO.Text))
                 cmd.Parameters.Add(New SqlCeParameter("@ci_codigo", vCI_CODIGO.SelectedValue))
@@ -209,7 +209,7 @@ Public Class frmSS_Nova
 
                 Try
                     cmd.ExecuteNonQuery()
-                    MsgBox("SS inserida com sucesso sob código provisório " & sOS_CODIGO, MsgBoxStyle.Exclamation, "Atenção!")
+                    MsgBox("SS inserida com sucesso sob código provisório " & sSS_CODIGO, MsgBoxStyle.Exclamation, "Atenção!")
                 Catch ex As SqlCeException
                     MsgBox(ex.Message, MsgBoxStyle.Critical, "Erro")
                 End Try

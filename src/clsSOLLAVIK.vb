@@ -41,7 +41,7 @@ Public Class clsSOLLAVIK
     End Sub
     Public Sub Executa_SQL(Optional ByVal par() As SqlCeParameter = Nothing)
         Dim t1 As Integer
-        Dim p As New SqlCeParameter
+        Dim p As SqlCeParameter
 
         vCmd.CommandText = sSql
         If Not (par Is Nothing) Then
@@ -349,7 +349,6 @@ Public Class clsSOLLAVIK
     Public Function Contar(ByVal column_name As String, ByVal table_name As String) As Integer
         Dim icount As Integer = 0
         Dim vExiste As Boolean
-        Dim apCmd As SqlCeCommand
         Dim apReader As SqlCeDataReader
 
         If Not vConectado Then Conecta_Banco()
@@ -357,8 +356,7 @@ Public Class clsSOLLAVIK
         vCmd.CommandText = sSql
         vCmd.Parameters.Clear()
         vCmd.Parameters.Add(New SqlCeParameter("@table_name", table_name))
-        apCmd = vCmd
-        apReader = apCmd.ExecuteReader
+        apReader = vCmd.ExecuteReader
         If apReader.Read Then
             vExiste = True
         Else
@@ -368,8 +366,7 @@ Public Class clsSOLLAVIK
         If vExiste Then
             sSql = "SELECT COUNT(" & column_name & ") NUM FROM " & table_name
             vCmd.CommandText = sSql
-            apCmd = vCmd
-            apReader = apCmd.ExecuteReader
+            apReader = vCmd.ExecuteReader
             If apReader.Read Then
                 icount = apReader("NUM")
             End If
@@ -921,14 +918,12 @@ Public Class clsSOLLAVIK
     End Sub
 
     Public Function Importar_OS(ByVal Progress As System.Windows.Forms.ProgressBar, ByVal Mensagem As System.Windows.Forms.Label, ByVal Botao As System.Windows.Forms.Button, ByVal sArquivo As String) As Boolean
-        Dim sFile As String
         Dim Conta As Integer
         Dim NTotal As Integer
         Dim iAlerta As StreamWriter
         Dim Arquivo As StreamReader
         Dim vLog As String
 
-        sFile = sArquivo
         vLog = cls.AppPath & "\IMPORT_LOG.TXT"
         iAlerta = Nothing
         Importar_OS = False
@@ -937,12 +932,12 @@ Public Class clsSOLLAVIK
         Conecta_Banco()
         Dim ae As SqlCeError
 
-        If File.Exists(sFile) Then
+        If File.Exists(sArquivo) Then
             Progress.Visible = True
             If File.Exists(vLog) Then File.Delete(vLog)
 
             NTotal = 0
-            Arquivo = New StreamReader(sFile, System.Text.Encoding.Default)
+            Arquivo = New StreamReader(sArquivo, System.Text.Encoding.Default)
             sSql = Arquivo.ReadLine
             While sSql IsNot Nothing
                 NTotal = NTotal + 1
@@ -953,7 +948,7 @@ Public Class clsSOLLAVIK
             Progress.Maximum = NTotal
             Botao.Text = "Cancelar"
 
-            Arquivo = New StreamReader(sFile, System.Text.Encoding.Default)
+            Arquivo = New StreamReader(sArquivo, System.Text.Encoding.Default)
             sSql = Arquivo.ReadLine
             Conta = 0
 

@@ -111,8 +111,6 @@ Partial Public Class frmFI_Dados
     End Sub
 
     Private Sub Monta_Form()
-        Dim okFI As Boolean = False
-
         drFI = dsFI.Tables(0).Rows(nRow)
 
         vFI_CODIGO.Text = drFI("FI_CODIGO")

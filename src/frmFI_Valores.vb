@@ -8,7 +8,6 @@ Public Class frmFI_Valores
     Dim dsFI As New DataSet()
     Dim drFI As DataRow
     Dim nRow As Integer
-    Dim bOK As Boolean
     Public CurrentRow As Integer = 0
 
     Public Sub New()
@@ -21,8 +20,6 @@ Public Class frmFI_Valores
     End Sub
 
     Private Sub Carrega_Dados()
-        Dim dsAux1 As New DataSet
-        Dim dsData As New DataSet
         Dim drSituac As DataRow
         Dim vSQL As String
 
@@ -67,7 +64,7 @@ Public Class frmFI_Valores
         vVI_SITUAC.ValueMember = "value"
 
         vVI_SITUAC.DisplayMember = "display"
-        vVI_SITUAC.DataSource = (tbSituac)
+        vVI_SITUAC.DataSource = tbSituac
 
         CurrentRow = nRow
         Monta_Form()

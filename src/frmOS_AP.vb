@@ -118,9 +118,6 @@ Partial Public Class frmOS_AP
         sOS_AP_INI = Format(vOS_AP_INI.Value, "HH,mm")
         sOS_AP_FIM = Format(vOS_AP_FIM.Value, "HH,mm")
         verifica_dados()
-        Dim TA As Integer = vTA_CODIGO.SelectedIndex
-        Dim OS As Integer = vOS_CODIGO.SelectedIndex
-        Dim FUN As Integer = vFN_CODIGO.SelectedIndex
         If ok = True Then
             cls.Insere_Apontamentos(vOS_CODIGO.SelectedValue, Format(vOS_DATA.Value, "yyyy-MM-dd"), _
                 vFN_CODIGO.SelectedValue, vTA_CODIGO.SelectedValue, _
@@ -139,9 +136,6 @@ Partial Public Class frmOS_AP
         sOS_AP_FIM = Format(vOS_AP_FIM.Value, "HH,mm")
         verifica_dados()
         If ok = True Then
-            Dim TA As Integer = vTA_CODIGO.SelectedIndex
-            Dim OS As Integer = vOS_CODIGO.SelectedIndex
-            Dim FUN As Integer = vFN_CODIGO.SelectedIndex
             cls.Altera_Apontamentos( _
                                     vOS_CODIGO.SelectedValue, _
                                     CStr(vOS_DATA.Value), _

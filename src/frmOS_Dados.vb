@@ -121,7 +121,7 @@ Public Class frmOS_Dados
             ' Each line of the equipment sheet becomes one row, split at its first colon, e.g.
             ' "Marca:XYZ" gives "Marca" and "XYZ". Splitting on line feed only leaves any carriage
             ' return at the end of the value.
-            tcEquipS = vFICHA.Split(New [Char]() {Chr(10)})
+            tcEquipS = vFICHA.Split(New Char() {Chr(10)})
 
             For Each vH In tcEquipS
                 ' Blank lines are skipped; a line with no colon goes whole into the value.

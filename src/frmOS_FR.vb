@@ -20,7 +20,7 @@ Public Class frmOS_FR
         Dim vCmdText As String = "UPDATE SMIOS3 SET OS_FR_Q_R=@vOS_FR_Q_R WHERE OS_CODIGO=@OS_CODIGO AND FR_CODIGO=@FR_CODIGO"
 
         cls.vCmd.CommandText = vCmdText
-        cls.VCmd.Parameters.Clear()
+        cls.vCmd.Parameters.Clear()
         cls.vCmd.Parameters.Add(New SqlServerCe.SqlCeParameter("@vOS_FR_Q_R", cls.nvl(Me.vOS_FR_Q_R.Text, "NULL")))
         cls.vCmd.Parameters.Add(New SqlServerCe.SqlCeParameter("@OS_CODIGO", OS_CODIGO))
         cls.vCmd.Parameters.Add(New SqlServerCe.SqlCeParameter("@FR_CODIGO", vFR_CODIGO))

@@ -134,8 +134,8 @@ Public Class frmOS_List
       Dim cmdItem As New SqlCeCommand(cQRY, cls.vCN)
       cmdItem.Parameters.Add(New SqlCeParameter("@OS_CODIGO", rOS("OS_CODIGO")))
       Dim rItem As SqlCeDataReader = cmdItem.ExecuteReader()
-      ' N is an Object, so the += below is late-bound. Each count starts from 0 per order.
-      Dim N As Object = 0
+      ' Each count starts from 0 per order.
+      Dim N As Integer = 0
       While rItem.Read()
         ' A task counts as pending only when TR_OK is neither "S" nor "N".
         If rItem("TR_OK").ToString <> "S" And rItem("TR_OK").ToString <> "N" Then

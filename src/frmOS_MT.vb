@@ -134,13 +134,7 @@ Public Class frmOS_MT
 
 
     Private Sub btnINSERIR_MT_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnINSERIR_MT.Click
-        Dim vIdx1 As Integer
-        Dim vIdx2 As Integer
-
         verifica_dados()
-
-        vIdx1 = vOS_CODIGO.SelectedIndex
-        vIdx2 = vMT_CODIGO.SelectedIndex
 
         If OK = True Then
             ' The fixed yyyy-MM-dd format keeps the stored date independent of the device's
@@ -155,12 +149,8 @@ Public Class frmOS_MT
 
     Private Sub btnALTERAR_MT_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnALTERAR_MT.Click
         Dim vID As String
-        Dim vIdx1 As Integer
-        Dim vIdx2 As Integer
 
         vID = dgApontamentos.Item(dgApontamentos.CurrentRowIndex, 5).ToString
-        vIdx1 = vOS_CODIGO.SelectedIndex
-        vIdx2 = vMT_CODIGO.SelectedIndex
 
         verifica_dados()
 

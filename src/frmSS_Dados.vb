@@ -92,7 +92,7 @@ Public Class frmSS_Dados
     Private Sub btn_ACAO_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_ACAO.Click
         If MsgBox("Deseja excluir essa SS?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Atenção!") = MsgBoxResult.Yes Then
             Dim vCmd As SqlCeCommand
-            Dim vSQL As [String]
+            Dim vSQL As String
             vSQL = "DELETE FROM SMISS WHERE SS_CODIGO=@SS_CODIGO"
             vCmd = New SqlCeCommand(vSQL, cls.vCN)
             vCmd.Parameters.AddWithValue("@SS_CODIGO", SS_CODIGO)

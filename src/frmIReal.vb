@@ -14,14 +14,14 @@ Public Class frmIReal
         vCT_NOME_R.Focus()
 
         InputPanel1.Enabled = True
-        Dim sl As String
-        sl = "SELECT OS.OS_CODIGO,OS.OS_TITULO,ST.OS_STATU_N,OS.TS_CODIGO,OS.CI_CODIGO,OS.EF_CODIGO,OS.OS_REFER,OS.CT_NOME_R,OS.OS_OBS "
-        sl = sl & "FROM SMIOS OS,SMIOSST ST "
-        sl = sl & "WHERE OS.OS_CODIGO = @OS_CODIGO "
-        sl = sl & "AND ST.OS_STATUS=OS.OS_STATUS"
+        Dim vSQL As String
+        vSQL = "SELECT OS.OS_CODIGO,OS.OS_TITULO,ST.OS_STATU_N,OS.TS_CODIGO,OS.CI_CODIGO,OS.EF_CODIGO,OS.OS_REFER,OS.CT_NOME_R,OS.OS_OBS "
+        vSQL = vSQL & "FROM SMIOS OS,SMIOSST ST "
+        vSQL = vSQL & "WHERE OS.OS_CODIGO = @OS_CODIGO "
+        vSQL = vSQL & "AND ST.OS_STATUS=OS.OS_STATUS"
 
         Dim Reader As SqlCeDataReader
-        cls.vCmd.CommandText = sl
+        cls.vCmd.CommandText = vSQL
         cls.vCmd.Parameters.Clear()
         cls.vCmd.Parameters.Add(New SqlCeParameter("@OS_CODIGO", OS_CODIGO))
         Reader = cls.vCmd.ExecuteReader
@@ -77,24 +77,24 @@ Public Class frmIReal
     ''' Sets ok and lists every missing selection in one message, not just the first.
     ''' </summary>
     Private Sub verifica_dados()
-        Dim vfim As String
+        Dim msg As String
         ok = True
-        vfim = ""
+        msg = ""
         If vTS_CODIGO.SelectedIndex = -1 Then
-            vfim = vfim & "- TP. SERV. INVÁLIDO" & vbCrLf
+            msg = msg & "- TP. SERV. INVÁLIDO" & vbCrLf
             ok = False
         End If
         If vCI_CODIGO.SelectedIndex = -1 Then
-            vfim = vfim & "- CAUSA INVÁLIDA" & vbCrLf
+            msg = msg & "- CAUSA INVÁLIDA" & vbCrLf
             ok = False
         End If
         If vEF_CODIGO.SelectedIndex = -1 Then
-            vfim = vfim & "- EFEITO INVÁLIDO" & vbCrLf
+            msg = msg & "- EFEITO INVÁLIDO" & vbCrLf
             ok = False
         End If
 
         If Not ok Then
-            MsgBox(vfim, vbCritical + vbOKOnly)
+            MsgBox(msg, vbCritical + vbOKOnly)
             Exit Sub
         End If
 

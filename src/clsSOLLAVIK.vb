@@ -379,8 +379,7 @@ Public Class clsSOLLAVIK
         Dim cmd As SqlCeCommand
         Dim Reader As SqlCeDataReader
 
-        sSql = ""
-        sSql = sSql + "SELECT COUNT(*) QTDE FROM SMIUSUA WHERE USUA_SIGLA=@USUARIO"
+        sSql = "SELECT COUNT(*) QTDE FROM SMIUSUA WHERE USUA_SIGLA=@USUARIO"
         cmd = New SqlCeCommand(sSql, cls.vCN)
         cmd.Parameters.Add(New SqlCeParameter("@USUARIO", If(vUSUARIO, "")))
         Reader = cmd.ExecuteReader
@@ -388,8 +387,7 @@ Public Class clsSOLLAVIK
         If Reader("QTDE") <> 1 Then Return "1"
         Reader.Close()
         cmd.Dispose()
-        sSql = ""
-        sSql = sSql + "SELECT COUNT(*) QTDE FROM SMIFN WHERE FN_CODIGO=@FUNCIONARIO"
+        sSql = "SELECT COUNT(*) QTDE FROM SMIFN WHERE FN_CODIGO=@FUNCIONARIO"
         cmd = New SqlCeCommand(sSql, cls.vCN)
         cmd.Parameters.Add(New SqlCeParameter("@FUNCIONARIO", If(vFUNCIONARIO, "")))
         Reader = cmd.ExecuteReader
@@ -397,8 +395,7 @@ Public Class clsSOLLAVIK
         If Reader("QTDE") <> 1 Then Return "2"
         Reader.Close()
         cmd.Dispose()
-        sSql = ""
-        sSql = sSql + "SELECT COUNT(*) QTDE FROM SMIUSUA WHERE USUA_SIGLA=@USUARIO and FN_CODIGO=@FUNCIONARIO"
+        sSql = "SELECT COUNT(*) QTDE FROM SMIUSUA WHERE USUA_SIGLA=@USUARIO and FN_CODIGO=@FUNCIONARIO"
         cmd = New SqlCeCommand(sSql, cls.vCN)
         cmd.Parameters.Add(New SqlCeParameter("@USUARIO", If(vUSUARIO, "")))
         cmd.Parameters.Add(New SqlCeParameter("@FUNCIONARIO", If(vFUNCIONARIO, "")))

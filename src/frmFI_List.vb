@@ -98,8 +98,7 @@ Public Class frmFI_List
             dr("LOC_CODIGO") = RdR("LOC_CODIGO")
             dr("MM_TITULO") = RdR("MM_TITULO")
             dr("FI_STATU_N") = RdR("FI_STATU_N")
-            sql = ""
-            sql &= "SELECT COUNT(*) QTDE1 FROM SMIRI1P WHERE FI_CODIGO=@FI_CODIGO"
+            sql = "SELECT COUNT(*) QTDE1 FROM SMIRI1P WHERE FI_CODIGO=@FI_CODIGO"
             dCmd = New System.Data.SqlServerCe.SqlCeCommand(sql, cls.vCN)
             dCmd.Parameters.AddWithValue("@FI_CODIGO", RdR("FI_CODIGO"))
             dRdR = dCmd.ExecuteReader
@@ -108,8 +107,7 @@ Public Class frmFI_List
             dRdR.Close()
             dCmd.Dispose()
 
-            sql = ""
-            sql &= "SELECT COUNT(*) QTDE FROM SMIRI1P WHERE FI_CODIGO=@FI_CODIGO and (VI_SITUAC = 'N' or VI_SITUAC = 'A' or VI_SITUAC = 'C')"
+            sql = "SELECT COUNT(*) QTDE FROM SMIRI1P WHERE FI_CODIGO=@FI_CODIGO and (VI_SITUAC = 'N' or VI_SITUAC = 'A' or VI_SITUAC = 'C')"
             dCmd = New System.Data.SqlServerCe.SqlCeCommand(sql, cls.vCN)
             dCmd.Parameters.AddWithValue("@FI_CODIGO", RdR("FI_CODIGO"))
             dRdR = dCmd.ExecuteReader
